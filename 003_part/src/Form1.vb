@@ -16,8 +16,8 @@ Partial Public Class Form1
     Dim thr2 As New Threading.Thread(AddressOf add2)
 
     ''' <summary>
-    ''' Adds two per pass, so only odd counts 1, 3 … 999 are shown; after 500 passes of 100 ms
-    ''' (about 50 s) i reaches 1000 and stops, keeping Value within Maximum 1000.
+    ''' Adds one per pass, showing counts 1, 2 … 1000; after 1000 passes of 100 ms (about 100 s)
+    ''' i reaches 1000 and stops, keeping Value within Maximum 1000.
     ''' </summary>
     Sub add1()
         Dim i As Integer = 0
@@ -26,7 +26,6 @@ Partial Public Class Form1
             i += 1
             Me.ProgressBar1.Value = i '显示当前 Value 属性
             Me.LblSum1.Text = CStr(i) '将计数值转换为字符串并输出到LblSum1.Text
-            i += 1
         Loop Until i >= 1000 '迭代
     End Sub
 
@@ -37,7 +36,6 @@ Partial Public Class Form1
             i += 1
             Me.ProgressBar2.Value = i '显示当前 Value 属性
             Me.LblSum2.Text = CStr(i) '将计数值转换为字符串并输出到LblSum2.Text
-            i += 1
         Loop Until i >= 1000 '迭代
     End Sub
 

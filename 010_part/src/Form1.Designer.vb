@@ -18,6 +18,9 @@ Partial Class Form1
         MyBase.Dispose(disposing)
     End Sub
 
+    'Windows 窗体设计器所必需的
+    Private components As System.ComponentModel.IContainer
+
     Private Sub InitializeComponent()
         Me.CalculateButton1 = New 自定义控件库.CalculateButton()
         Me.PersonInfo1 = New 个人信息.PersonInfo()

@@ -1,0 +1,66 @@
+using System;
+using System.Collections.Generic;
+using System.Drawing;
+using System.Linq;
+using System.Reflection;
+using System.Threading;
+using System.Windows.Forms;
+
+[assembly: Xunit.CollectionBehavior(DisableTestParallelization = true)]
+
+/// <summary>Runs a test's forms on a UI thread of their own and answers the modal windows they open.</summary>
+internal static class Ui
+{
+    public static void Run(Action body)
+    {
+        Exception error = null;
+        var thread = new Thread(() => { try { body(); } catch (Exception ex) { error = ex; } });
+        thread.SetApartmentState(ApartmentState.STA);
+        thread.Start();
+        thread.Join();
+        if (error != null) throw new Exception(error.Message, error);
+    }
+
+    /// <summary>Runs action; each modal window that opens meanwhile is handed to answer, whose result closes it.
+    /// Returns the text of each window met: a message box's message, else its title.</summary>
+    public static List<string> Modal(Action action, Func<Form, DialogResult> answer)
+    {
+        var seen = new List<string>();
+        var handled = new HashSet<Form>();
+        var timer = new System.Windows.Forms.Timer { Interval = 100 };
+        timer.Tick += (s, e) =>
+        {
+            foreach (Form form in Application.OpenForms.Cast<Form>().ToList())
+            {
+                if (!form.Modal || !form.Visible || !handled.Add(form)) continue;
+                var text = form.GetType().GetField("msgbox_text", BindingFlags.NonPublic | BindingFlags.Instance);
+                seen.Add(text != null ? (string)text.GetValue(form) : form.Text);
+                var result = answer(form);
+                if (result != DialogResult.None) form.DialogResult = result;
+            }
+        };
+        timer.Start();
+        try { action(); } finally { timer.Stop(); }
+        return seen;
+    }
+
+    public static List<string> Modal(Action action, DialogResult result = DialogResult.OK) => Modal(action, f => result);
+
+    public static void Pump(int milliseconds)
+    {
+        var end = DateTime.Now.AddMilliseconds(milliseconds);
+        while (DateTime.Now < end) { Application.DoEvents(); Thread.Sleep(10); }
+    }
+
+    /// <summary>What the screen shows of a control now, drawing done outside Paint included.</summary>
+    public static Bitmap Screen(Control control)
+    {
+        Pump(300);
+        var bitmap = new Bitmap(control.Width, control.Height);
+        using (var g = Graphics.FromImage(bitmap))
+            g.CopyFromScreen(control.PointToScreen(Point.Empty), Point.Empty, control.Size);
+        return bitmap;
+    }
+
+    public static T Find<T>(Control parent, string name) where T : Control => (T)parent.Controls.Find(name, true).Single();
+}
