@@ -17,7 +17,7 @@ Public Class Form1
         g = e.Graphics
         ' GDI+ keeps a file-loaded Bitmap's file locked, so copying it and disposing the source
         ' frees pic1.jpg for Save to overwrite.
-        Dim src As New Bitmap(Application.StartupPath + "\pic1.jpg")
+        Dim src As New Bitmap(IO.Path.Combine(Application.StartupPath, "pic1.jpg"))
         bm = New Bitmap(src)
         src.Dispose()
         g.DrawImage(bm, New Point(0, 0))  '盖贝图片
@@ -38,7 +38,7 @@ Public Class Form1
                 bm.RotateFlip(RotateFlipType.RotateNoneFlipY)
 
             Case "保存"
-                bm.Save(System.Windows.Forms.Application.StartupPath + "\pic1.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                bm.Save(IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "pic1.jpg"), System.Drawing.Imaging.ImageFormat.Jpeg)
                 ' Saving leaves the image unchanged, so no redraw is needed.
                 Exit Sub
         End Select

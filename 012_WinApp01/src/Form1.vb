@@ -5,7 +5,7 @@ Public Class Form1
     ''' <summary>
     ''' WithEvents lets "Handles btn.Click" wire the handler to whatever object is assigned here.
     ''' </summary>
-    Private WithEvents btn As System.Windows.Forms.Button
+    Private WithEvents btn As New System.Windows.Forms.Button
 
     Public Sub New()
         MyBase.New()
@@ -15,7 +15,7 @@ Public Class Form1
 
     End Sub
 
-    Dim col As Collection
+    Dim col As New Collection
     Dim myEvents As MyMouseEvent
 
     ''' <summary>

@@ -46,6 +46,11 @@ Public Class Form1
         End With
     End Sub
 
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' Invalidating the form repaints it, so only the arc and the line of Paint remain.
+        Me.Invalidate()
+    End Sub
+
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim markBrush As SolidBrush = New SolidBrush(Color.FromArgb(255, 0, 0, 255))
         ' Alpha 128 of 255 is about half opaque.

@@ -14,7 +14,12 @@ internal static class Ui
     public static void Run(Action body)
     {
         Exception error = null;
-        var thread = new Thread(() => { try { body(); } catch (Exception ex) { error = ex; } });
+        var thread = new Thread(() =>
+        {
+            try { body(); }
+            catch (Exception ex) { error = ex; }
+            finally { foreach (Form left in Application.OpenForms.Cast<Form>().ToList()) left.Dispose(); }
+        });
         thread.SetApartmentState(ApartmentState.STA);
         thread.Start();
         thread.Join();

@@ -15,6 +15,10 @@ Friend Module Ui
                                          body()
                                      Catch ex As Exception
                                          failure = ex
+                                     Finally
+                                         For Each leftOver In Application.OpenForms.Cast(Of Form).ToList()
+                                             leftOver.Dispose()
+                                         Next
                                      End Try
                                  End Sub)
         worker.SetApartmentState(ApartmentState.STA)
@@ -81,6 +85,31 @@ Friend Module Ui
         Next
         Return False
     End Function
+
+    ''' <summary>
+    ''' Puts the named files that the build copied beside the tests beside the program that
+    ''' runs them, where Application.StartupPath looks, and takes them away when disposed.
+    ''' </summary>
+    Function Beside(ParamArray names As String()) As IDisposable
+        Dim placed = names.Select(Function(n) IO.Path.Combine(Application.StartupPath, n)).ToArray()
+        For i = 0 To names.Length - 1
+            IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, names(i)), placed(i), True)
+        Next
+        Return New Placed(placed)
+    End Function
+
+    Private Class Placed
+        Implements IDisposable
+        Private ReadOnly files As String()
+        Sub New(ByVal files As String())
+            Me.files = files
+        End Sub
+        Sub Dispose() Implements IDisposable.Dispose
+            For Each f In files
+                IO.File.Delete(f)
+            Next
+        End Sub
+    End Class
 
     Function Find(Of T As Control)(ByVal parent As Control, ByVal name As String) As T
         Return CType(parent.Controls.Find(name, True).Single(), T)
