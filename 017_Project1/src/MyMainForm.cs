@@ -109,6 +109,8 @@ namespace Project1
 
 		public MyMainForm()
 		{
+			InitializeComponent();
+
 			lb1 = new Label();
 			txtbox = new TextBox();
 
@@ -130,8 +132,6 @@ namespace Project1
 				withBlock.Size = new Size(new Point(70, 20));
 			}
 
-			// Only these two controls are shown; the other fields are filled only by
-			// InitializeComponent.
 			Controls.Add(lb1);
 			Controls.Add(txtbox);
 		}
@@ -141,7 +141,7 @@ namespace Project1
 		/// controls.
 		/// </summary>
 		[STAThread()]
-		public static void main()
+		public static void Main()
 		{
 			var myForm = new MyMainForm();
 			Application.Run(myForm);
@@ -156,6 +156,17 @@ namespace Project1
 		private System.Windows.Forms.TextBox _TextBox2;
 
 		private bool loop;
+
+		/// <summary>
+		/// Stores the surname in TextBox1 and the given name in TextBox2 through Employee's
+		/// indexer, then shows the name that the indexer gives back.
+		/// </summary>
+		private void Button1_Click(object sender, EventArgs e)
+		{
+			Employee employee = new Employee();
+			employee[TextBox1.Text, TextBox2.Text] = TextBox1.Text + TextBox2.Text;
+			MessageBox.Show(employee[TextBox1.Text, TextBox2.Text]);
+		}
 
 		private void InitializeComponent()
 		{

@@ -9,6 +9,11 @@ namespace 画刷使用
 	{
 		
 		
+		/// <summary>
+		/// Required designer variable.
+		/// </summary>
+		private System.ComponentModel.Container components = null;
+
 		public Form1()
 		{
 			this.InitializeComponent();

@@ -12,6 +12,11 @@ namespace 画刷使用
 			// Main starts Form2, so the clipped picture is the window shown at startup.
 			Application.Run(new Form2());
 		}
+		/// <summary>
+		/// Required designer variable.
+		/// </summary>
+		private System.ComponentModel.Container components = null;
+
 		public Form2()
 		{
 			this.InitializeComponent();
@@ -50,7 +55,7 @@ namespace 画刷使用
 		
 		private void Form2_Paint(object sender, System.Windows.Forms.PaintEventArgs e)
 		{
-			Bitmap bitmap = new Bitmap("D:\\WINDOWS\\Web\\Wallpaper\\ascent.jpg");
+			Bitmap bitmap = new Bitmap(System.IO.Path.Combine(Application.StartupPath, "ascent.jpg"));
 			// Point (200, 100) cuts a notch into the right edge of the rectangle, which gives a
 			// five-point outline.
 			Point[] points = new Point[]{new Point(380, 20), new Point(20, 20), new Point(20, 200), new Point(380, 200), new Point(200, 100)};

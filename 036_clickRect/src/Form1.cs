@@ -15,6 +15,11 @@ namespace clickRect
 			Application.Run( frm );
 		}
 
+		/// <summary>
+		/// 必要なデザイナ変数です。
+		/// </summary>
+		private System.ComponentModel.Container components = null;
+
 		public Form1()
 		{
 			MouseDown += new MouseEventHandler(Form1_MouseDown);
@@ -63,6 +68,17 @@ namespace clickRect
 
 		private void Form1_Load(object sender, System.EventArgs e)
 		{
+		}
+		/// <summary>
+		/// Reports a click inside the triangle that Form1_Paint clips "Big Apple" to; a click
+		/// outside it is ignored.
+		/// </summary>
+		private void Form1_MouseDown(object sender, MouseEventArgs e)
+		{
+			System.Drawing.Drawing2D.GraphicsPath path=new System.Drawing.Drawing2D.GraphicsPath();
+			path.AddPolygon(new Point[]{new Point(200,20),new Point(20,400),new Point(380,400)});
+			if(path.IsVisible(e.X,e.Y))
+				MessageBox.Show("Big Apple ("+e.X+", "+e.Y+")");
 		}
 		private void Form1_Paint(object sender, PaintEventArgs e)
 		{

@@ -1,6 +1,7 @@
 using System;
 using System.Collections.Generic;
 using System.Drawing;
+using System.IO;
 using System.Linq;
 using System.Reflection;
 using System.Threading;
@@ -65,6 +66,35 @@ internal static class Ui
         using (var g = Graphics.FromImage(bitmap))
             g.CopyFromScreen(control.PointToScreen(Point.Empty), Point.Empty, control.Size);
         return bitmap;
+    }
+
+    /// <summary>Puts the named files that the build copied beside the tests beside the program that runs
+    /// them, where Application.StartupPath looks, and takes them away when disposed.</summary>
+    public static IDisposable Beside(params string[] names)
+    {
+        var placed = names.Select(n => Path.Combine(Application.StartupPath, n)).ToArray();
+        for (int i = 0; i < names.Length; i++)
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, names[i]), placed[i], true);
+        return new Placed(placed);
+    }
+
+    sealed class Placed : IDisposable
+    {
+        readonly string[] files;
+        public Placed(string[] files) { this.files = files; }
+        public void Dispose() { foreach (var f in files) File.Delete(f); }
+    }
+
+    /// <summary>Whether any pixel of the shot within the rectangle is near the colour.</summary>
+    public static bool Shows(Bitmap shot, Rectangle area, Color colour)
+    {
+        for (int x = area.Left; x < area.Right; x++)
+            for (int y = area.Top; y < area.Bottom; y++)
+            {
+                var p = shot.GetPixel(x, y);
+                if (Math.Abs(p.R - colour.R) + Math.Abs(p.G - colour.G) + Math.Abs(p.B - colour.B) < 90) return true;
+            }
+        return false;
     }
 
     public static T Find<T>(Control parent, string name) where T : Control => (T)parent.Controls.Find(name, true).Single();

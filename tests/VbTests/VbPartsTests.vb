@@ -200,6 +200,22 @@ Public Class VbPartsTests
     End Sub
 
     <Fact>
+    Public Sub Pressure_test_form_shows_both_gauges_with_their_scales()
+        Run(Sub()
+                Dim form As New 压力表测试.Form1
+                form.Show()
+                For Each name In {"Pressure1", "Pressure2"}
+                    Dim gauge = Find(Of 压力表.Pressure)(form, name)
+                    Assert.True(gauge.Visible)
+                    Assert.Equal({"0", "100"}, gauge.Controls.OfType(Of Label)().Select(Function(l) l.Text).OrderBy(Function(t) t.Length).ToArray())
+                    Using shot = Screen(gauge.Controls.OfType(Of PictureBox)().Single())
+                        Assert.True(Shows(shot, New Rectangle(10, 58, 5, 5), Color.Black))
+                    End Using
+                Next
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Gdi_form_paints_Button1_draws_over_it_and_Button2_restores_it()
         Run(Sub()
                 Dim form As New GdiApp01.Form1
