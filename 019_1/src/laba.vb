@@ -2,6 +2,31 @@ Public Class laba
 
     Dim i As Boolean
     Dim p_cando As Boolean
+    Dim p_ctime As Short
+
+    ''' <summary>
+    ''' The flash interval of Timer1, in milliseconds.
+    ''' </summary>
+    Public Property dtime() As Integer
+        Get
+            Return Timer1.Interval
+        End Get
+        Set(ByVal value As Integer)
+            Timer1.Interval = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' The ticks counted since the horn was switched on.
+    ''' </summary>
+    Public Property ctime() As Short
+        Get
+            Return p_ctime
+        End Get
+        Set(ByVal value As Short)
+            p_ctime = value
+        End Set
+    End Property
 
     Public Property cando() As Boolean
         Get
@@ -9,9 +34,10 @@ Public Class laba
         End Get
         Set(ByVal value As Boolean)
             p_cando = value
-            ' Turning on starts the 500 ms timer; turning off stops it but leaves whichever image
-            ' was last shown.
+            ' Turning on restarts the tick count and the dtime timer; turning off stops it but
+            ' leaves whichever image was last shown.
             If cando = True Then
+                ctime = 0
                 Timer1.Enabled = True
             Else : Timer1.Enabled = False
             End If
@@ -22,13 +48,16 @@ Public Class laba
         ' Flip before loading so each tick shows the other picture.
         i = Not (i)
         laba_SetBmp()
+        ' Once 3 seconds have passed since it was switched on, the horn switches itself off.
+        ctime += 1S
+        If ctime * dtime >= 3000 Then cando = False
     End Sub
 
 
     Private Sub laba_SetBmp()
         If i = False Then
-            Me.BackgroundImage = New Bitmap("K:\书籍编写\vb.net培训教程\喇叭1\喇叭2.jpg")
-        Else : Me.BackgroundImage = New Bitmap("K:\书籍编写\vb.net培训教程\喇叭1\喇叭1.jpg")
+            Me.BackgroundImage = New Bitmap(IO.Path.Combine(Application.StartupPath, "喇叭2.jpg"))
+        Else : Me.BackgroundImage = New Bitmap(IO.Path.Combine(Application.StartupPath, "喇叭1.jpg"))
         End If
     End Sub
 

@@ -17,6 +17,7 @@ namespace 压力表
 			// 
 			// pictureBox1
 			// 
+			this.pictureBox1.BackColor = System.Drawing.SystemColors.Control;
 			this.pictureBox1.Dock = System.Windows.Forms.DockStyle.Fill;
 			this.pictureBox1.Location = new System.Drawing.Point(0, 0);
 			this.pictureBox1.Name = "pictureBox1";

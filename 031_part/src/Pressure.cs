@@ -26,6 +26,10 @@ namespace 压力表
 		private float p_press;
 		// Store the full-scale value
 		private float p_Max;
+		// Store the low end of the scale
+		private float p_Min;
+		// Store the alert pressure; NaN until it is set
+		private float p_alert = float.NaN;
 
 		/// <summary>
 		/// Delegate for the dangerous pressure event
@@ -33,7 +37,7 @@ namespace 压力表
 		public delegate void alertHandler();
 
 		/// <summary>
-		/// Event that occurs when the pressure exceeds about 5/6 of the maximum value
+		/// Event that occurs when the pressure exceeds alertValue
 		/// </summary>
 		public event alertHandler alert
 		{
@@ -51,30 +55,29 @@ namespace 压力表
 		}
 
 		/// <summary>
-		/// Set the pressure of the current pressure gauge, clamped between 0 and the maximum.
-		/// If the pressure exceeds about 5/6 of the maximum, the alert event occurs.
+		/// Set the pressure of the current pressure gauge, clamped between minValue and the maximum.
+		/// If the pressure exceeds alertValue, the alert event occurs.
 		/// </summary>
 		public float press
 		{
 			get
 			{
-				// Clamp again on read, because Max may have been lowered after the last set.
+				// Clamp again on read, because Max or minValue may have changed after the last set.
 				if(p_press>Max)
 					p_press=Max;
-				else if(p_press<0)
-					p_press=0;
+				else if(p_press<p_Min)
+					p_press=p_Min;
 				return p_press;
 			}
 			set
 			{
 				if(value>Max)
 					value=Max;
-				else if(value<0)
-					value=0;
+				else if(value<p_Min)
+					value=p_Min;
 				p_press=value;
-				// 0.8333 is about 5/6, so with Max 100 the alert fires above 83.33. It fires on
-				// every set above that value, not only when the reading first crosses it.
-				if(p_press>(0.8333*Max))
+				// It fires on every set above alertValue, not only when the reading first crosses it.
+				if(p_press>AlertAt)
 					if(alertHandlers!=null)
 						alertHandlers();
 				label2.Text=Max.ToString();
@@ -97,6 +100,62 @@ namespace 压力表
 			}
 		}
 		/// <summary>
+		/// The full-scale value, as the host's designer sets it
+		/// </summary>
+		public short maxValue
+		{
+			get
+			{
+				return (short)Max;
+			}
+			set
+			{
+				Max=value;
+				label2.Text=Max.ToString();
+			}
+		}
+
+		/// <summary>
+		/// The low end of the scale, 0 by default; press is clamped to it
+		/// </summary>
+		public short minValue
+		{
+			get
+			{
+				return (short)p_Min;
+			}
+			set
+			{
+				p_Min=value;
+				label1.Text=value.ToString();
+			}
+		}
+
+		/// <summary>
+		/// The pressure above which the alert event occurs; while it is not set, about 5/6 of the
+		/// maximum (0.8333, so with Max 100 the alert fires above 83.33)
+		/// </summary>
+		public short alertValue
+		{
+			get
+			{
+				return (short)AlertAt;
+			}
+			set
+			{
+				p_alert=value;
+			}
+		}
+
+		private double AlertAt
+		{
+			get
+			{
+				return float.IsNaN(p_alert) ? 0.8333*Max : p_alert;
+			}
+		}
+
+		/// <summary>
 		/// Calculates the pointer direction and draws the pointer on the dial
 		/// </summary>
 		private void draw()
@@ -106,11 +165,11 @@ namespace 压力表
 			float x,y;
 			// The radius is half the width, so the needle reaches the left and right edges.
 			float R=Xcenter;
-			// Zero pressure gives an angle of -π, so the needle points left. Full scale gives -2π,
-			// so it points right. At half scale (50 of 100) the angle is -1.5π and the sine is 1,
-			// so the needle points straight down, because screen y grows downward.
-			x=(float)(Xcenter+R*Math.Cos(-Math.PI/Max*press-Math.PI));
-			y=(float)(Ycenter+R*Math.Sin(-Math.PI/Max*press-Math.PI));
+			// The low end gives an angle of -π, so the needle points left. Full scale gives -2π,
+			// so it points right. At half scale (50 of 0 to 100) the angle is -1.5π and the sine
+			// is 1, so the needle points straight down, because screen y grows downward.
+			x=(float)(Xcenter+R*Math.Cos(-Math.PI/(Max-p_Min)*(press-p_Min)-Math.PI));
+			y=(float)(Ycenter+R*Math.Sin(-Math.PI/(Max-p_Min)*(press-p_Min)-Math.PI));
 			Graphics g=pictureBox1.CreateGraphics();
 			// The whole box is cleared, so only the needle is shown.
 			g.Clear(SystemColors.Control);
