@@ -33,6 +33,7 @@ internal static class Ui
     {
         var seen = new List<string>();
         var handled = new HashSet<Form>();
+        Exception failure = null;
         var timer = new System.Windows.Forms.Timer { Interval = 100 };
         timer.Tick += (s, e) =>
         {
@@ -41,12 +42,22 @@ internal static class Ui
                 if (!form.Modal || !form.Visible || !handled.Add(form)) continue;
                 var text = form.GetType().GetField("msgbox_text", BindingFlags.NonPublic | BindingFlags.Instance);
                 seen.Add(text != null ? (string)text.GetValue(form) : form.Text);
-                var result = answer(form);
-                if (result != DialogResult.None) form.DialogResult = result;
+                try
+                {
+                    var result = answer(form);
+                    if (result != DialogResult.None) form.DialogResult = result;
+                }
+                catch (Exception ex)
+                {
+                    // Thrown out of a tick, it would leave the window open and the test hanging.
+                    failure = ex;
+                    form.DialogResult = DialogResult.Cancel;
+                }
             }
         };
         timer.Start();
         try { action(); } finally { timer.Stop(); }
+        if (failure != null) throw new Exception(failure.Message, failure);
         return seen;
     }
 

@@ -34,14 +34,21 @@ Friend Module Ui
     Function Modal(ByVal action As Action, ByVal answer As Func(Of Form, DialogResult)) As List(Of String)
         Dim seen As New List(Of String)
         Dim handled As New HashSet(Of Form)
+        Dim failure As Exception = Nothing
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
                                    For Each form As Form In Application.OpenForms.Cast(Of Form).ToList()
                                        If Not form.Modal OrElse Not form.Visible OrElse Not handled.Add(form) Then Continue For
                                        Dim text = form.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                                        seen.Add(If(text IsNot Nothing, CStr(text.GetValue(form)), form.Text))
-                                       Dim result = answer(form)
-                                       If result <> DialogResult.None Then form.DialogResult = result
+                                       Try
+                                           Dim result = answer(form)
+                                           If result <> DialogResult.None Then form.DialogResult = result
+                                       Catch ex As Exception
+                                           ' Thrown out of a tick, it would leave the window open and the test hanging.
+                                           failure = ex
+                                           form.DialogResult = DialogResult.Cancel
+                                       End Try
                                    Next
                                End Sub
         timer.Start()
@@ -50,6 +57,7 @@ Friend Module Ui
         Finally
             timer.Stop()
         End Try
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
         Return seen
     End Function
 
