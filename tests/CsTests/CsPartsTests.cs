@@ -82,7 +82,13 @@ public class CsPartsTests
         var panels = form.Controls.OfType<StatusBar>().Single().Panels;
         Assert.Equal("Ready...", panels[0].Text);
         Assert.Equal(DateTime.Today.ToLongDateString(), panels[1].Text);
-        Assert.Single(Ui.Modal(Ui.Find<Button>(form, "Button7").PerformClick, f => Assert.IsAssignableFrom<Form>(f.Controls.OfType<Button>().Single(b => b.Text == "Open").FindForm()) != null ? DialogResult.Cancel : DialogResult.Cancel));
+        OpenFileDialog dialog = null;
+        Ui.Modal(Ui.Find<Button>(form, "Button7").PerformClick, f =>
+        {
+            dialog = (OpenFileDialog)f.GetType().GetField("owner", BindingFlags.NonPublic | BindingFlags.Instance).GetValue(f);
+            return DialogResult.Cancel;
+        });
+        Assert.Equal(2, dialog.FilterIndex);
         var context = form.ContextMenu.MenuItems.Cast<MenuItem>().ToList();
         Assert.Equal(new[] { "文件", "编辑", "帮助" }, context.Select(m => m.Text));
         context[0].MenuItems.Cast<MenuItem>().Single(m => m.Text == "关闭").PerformClick();
