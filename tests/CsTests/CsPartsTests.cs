@@ -7,9 +7,6 @@ using Xunit;
 
 public class CsPartsTests
 {
-    static void Raise(Control control, string method, EventArgs e) =>
-        control.GetType().GetMethod(method, BindingFlags.NonPublic | BindingFlags.Instance, null, new[] { e.GetType() }, null).Invoke(control, new object[] { e });
-
     [Fact]
     public void MyForm_shows_its_controls_and_Button1_the_stored_name() => Ui.Run(() =>
     {
@@ -169,7 +166,7 @@ public class CsPartsTests
         using (var g = Graphics.FromImage(canvas))
         {
             g.Clear(Color.White);
-            Raise(shape, "OnPaint", new PaintEventArgs(g, new Rectangle(0, 0, 140, 60)));
+            Ui.Raise(shape, "OnPaint", new PaintEventArgs(g, new Rectangle(0, 0, 140, 60)));
             Assert.Equal(Color.Blue.ToArgb(), canvas.GetPixel(60, 30).ToArgb());
             Assert.Equal(Color.White.ToArgb(), canvas.GetPixel(130, 50).ToArgb());
         }
@@ -187,7 +184,7 @@ public class CsPartsTests
             Assert.True(Ui.Shows(shot, new Rectangle(120, 40, 120, 80), Color.Blue));
             Assert.False(Ui.Shows(shot, new Rectangle(50, 0, 40, 100), Color.Blue));
         }
-        Assert.Equal(new[] { "Big Apple (200, 100)" }, Ui.Modal(() => Raise(form, "OnMouseDown", new MouseEventArgs(MouseButtons.Left, 1, 200, 100, 0))));
-        Assert.Empty(Ui.Modal(() => Raise(form, "OnMouseDown", new MouseEventArgs(MouseButtons.Left, 1, 20, 30, 0))));
+        Assert.Equal(new[] { "Big Apple (200, 100)" }, Ui.Modal(() => Ui.Raise(form, "OnMouseDown", new MouseEventArgs(MouseButtons.Left, 1, 200, 100, 0))));
+        Assert.Empty(Ui.Modal(() => Ui.Raise(form, "OnMouseDown", new MouseEventArgs(MouseButtons.Left, 1, 20, 30, 0))));
     });
 }

@@ -8,9 +8,6 @@ using Xunit;
 
 public class FoundationTests
 {
-    static void Raise(Control control, string method, EventArgs e) =>
-        control.GetType().GetMethod(method, BindingFlags.NonPublic | BindingFlags.Instance, null, new[] { e.GetType() }, null).Invoke(control, new object[] { e });
-
     [Fact]
     public void Arrays_count_letters_and_sort_ten_random_numbers() => Ui.Run(() =>
     {
@@ -67,7 +64,7 @@ public class FoundationTests
 
         var bar = Ui.Find<TrackBar>(form, "TrackBar1");
         bar.Value = 50;
-        Raise(bar, "OnScroll", EventArgs.Empty);
+        Ui.Raise(bar, "OnScroll", EventArgs.Empty);
         Assert.Equal(0.5, form.Opacity);
         Assert.Equal("窗体透明度：50%", Ui.Find<Label>(form, "Label1").Text);
 
@@ -139,13 +136,13 @@ public class FoundationTests
         form.Show();
         var account = Ui.Find<TextBox>(form, "TextBox1");
         account.Text = "123456";
-        Assert.Equal(new[] { "账号不能够为数字" }, Ui.Modal(() => Raise(account, "OnLeave", EventArgs.Empty)));
+        Assert.Equal(new[] { "账号不能够为数字" }, Ui.Modal(() => Ui.Raise(account, "OnLeave", EventArgs.Empty)));
         Assert.Equal("", account.Text);
         account.Text = "ab";
-        Assert.Equal(new[] { "账号不能少于4个字符" }, Ui.Modal(() => Raise(account, "OnLeave", EventArgs.Empty)));
+        Assert.Equal(new[] { "账号不能少于4个字符" }, Ui.Modal(() => Ui.Raise(account, "OnLeave", EventArgs.Empty)));
         Assert.Equal("ab", account.Text);
         account.Text = "abcd";
-        Assert.Empty(Ui.Modal(() => Raise(account, "OnLeave", EventArgs.Empty)));
+        Assert.Empty(Ui.Modal(() => Ui.Raise(account, "OnLeave", EventArgs.Empty)));
         form.Close();
     });
 
@@ -173,17 +170,17 @@ public class FoundationTests
     {
         var form = new WindowsApplication1.Form1();
         form.Show();
-        Raise(form, "OnMouseMove", new MouseEventArgs(MouseButtons.None, 0, 40, 50, 0));
+        Ui.Raise(form, "OnMouseMove", new MouseEventArgs(MouseButtons.None, 0, 40, 50, 0));
         Assert.Equal("40, 50", Ui.Find<Label>(form, "Label2").Text);
-        Raise(form, "OnMouseDown", new MouseEventArgs(MouseButtons.Left, 1, 7, 8, 0));
+        Ui.Raise(form, "OnMouseDown", new MouseEventArgs(MouseButtons.Left, 1, 7, 8, 0));
         Assert.Equal("7, 8", Ui.Find<Label>(form, "Label4").Text);
-        Assert.Equal(new[] { "你现在单击了鼠标右键" }, Ui.Modal(() => Raise(form, "OnMouseDown", new MouseEventArgs(MouseButtons.Right, 1, 9, 9, 0))));
+        Assert.Equal(new[] { "你现在单击了鼠标右键" }, Ui.Modal(() => Ui.Raise(form, "OnMouseDown", new MouseEventArgs(MouseButtons.Right, 1, 9, 9, 0))));
 
         var target = Ui.Find<Button>(form, "Button2");
         var drop = new DragEventArgs(new DataObject(DataFormats.Text, "dragged"), 0, 0, 0, DragDropEffects.All, DragDropEffects.None);
-        Raise(target, "OnDragEnter", drop);
+        Ui.Raise(target, "OnDragEnter", drop);
         Assert.Equal(DragDropEffects.Copy, drop.Effect);
-        Raise(target, "OnDragDrop", drop);
+        Ui.Raise(target, "OnDragDrop", drop);
         Assert.Equal("dragged", target.Text);
 
         Ui.Find<TextBox>(form, "TextBox1").Text = "via clipboard";

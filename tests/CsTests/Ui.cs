@@ -108,5 +108,9 @@ internal static class Ui
         return false;
     }
 
+    /// <summary>Calls a control's protected On… method, as the input it stands for would.</summary>
+    public static void Raise(Control control, string method, EventArgs e) =>
+        control.GetType().GetMethod(method, BindingFlags.NonPublic | BindingFlags.Instance, null, new[] { e.GetType() }, null).Invoke(control, new object[] { e });
+
     public static T Find<T>(Control parent, string name) where T : Control => (T)parent.Controls.Find(name, true).Single();
 }
