@@ -99,6 +99,7 @@ namespace 压力表
 				p_Max=value;
 			}
 		}
+
 		/// <summary>
 		/// The full-scale value, as the host's designer sets it
 		/// </summary>
@@ -147,6 +148,7 @@ namespace 压力表
 			}
 		}
 
+		// The alert threshold: alertValue once it is set, else about 5/6 of the maximum
 		private double AlertAt
 		{
 			get
