@@ -23,9 +23,9 @@ Public Class Form1
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         OleDA1.Fill(Ds1)
         TextBox4.DataBindings.Add(New Binding("text", Ds1, "客户.地址"))
-        TextBox5.DataBindings.Add(New Binding("text", Ds1.客户, "电话"))
-        ' The manager is looked up by data source and member, so only controls bound through Ds1
-        ' and "客户" follow this position.
+        TextBox5.DataBindings.Add(New Binding("text", Ds1, "客户.电话"))
+        ' The manager is looked up by data source and member; every box is bound through Ds1
+        ' and "客户", so all of them follow this position.
         myBMB = Me.GroupBox1.BindingContext(Ds1, "客户")
     End Sub
 

@@ -53,6 +53,7 @@ Public Class DatabaseTests
                 click("Button3")
                 Assert.Equal("KH002", id.Text)
                 Assert.Equal("中山大道 8 号", Find(Of TextBox)(form, "TextBox4").Text)
+                Assert.Equal("(025) 82345678", Find(Of TextBox)(form, "TextBox5").Text)
                 click("Button4")
                 Assert.Equal("KH005", id.Text)
                 click("Button3")
