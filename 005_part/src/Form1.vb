@@ -22,6 +22,15 @@ Public Class Form1
         NewForm.Text = "子窗体" & MdiChildren.Length
         NewForm.Show()
     End Sub
+    '*************
+    '关闭当前窗口
+
+    Private Sub MenuClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuClose.Click
+        Dim activeForm As Form = Me.ActiveMdiChild
+        If Not activeForm Is Nothing Then
+            activeForm.Close()
+        End If
+    End Sub
     '*********************************************************************************
     '拷贝当前文本
 

@@ -40,7 +40,7 @@ Public Class FoundationTests
     End Sub
 
     <Fact>
-    Public Sub Mdi_children_open_numbered_copy_paste_and_tile()
+    Public Sub Mdi_children_open_numbered_copy_paste_tile_and_close()
         Run(Sub()
                 Dim form As New 多文档.Form1
                 form.Show()
@@ -73,6 +73,14 @@ Public Class FoundationTests
                 menus(2).MenuItems(2).PerformClick()
                 Pump(100)
                 Assert.NotEqual(first.Top, second.Top)
+
+                second.Activate()
+                Pump(100)
+                menus(0).MenuItems(1).PerformClick()
+                Assert.Equal({first}, form.MdiChildren)
+                menus(0).MenuItems(1).PerformClick()
+                menus(0).MenuItems(1).PerformClick()
+                Assert.Empty(form.MdiChildren)
                 form.Close()
             End Sub)
     End Sub
