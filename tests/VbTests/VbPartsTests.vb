@@ -123,6 +123,7 @@ Public Class VbPartsTests
                 Assert.Equal({"My name is mad dog"}, said("Button6"))
                 Assert.Equal({"cos(10)等于" & CStr(Math.Cos(10))}, said("Button7"))
                 Assert.Equal("8", Find(Of TextBox)(form, "TextBox1").Text)
+                Assert.Equal({"my weight is :100"}, said("Button8"))
                 Assert.Equal({"I am a Tiger", "my weight is :100"}, said("Button9"))
                 Assert.Equal({"I am a White_Tiger", "my weight is :110"}, said("Button10"))
                 Assert.Equal({"My name is :", "My name is :Dog"}, said("Button12"))
