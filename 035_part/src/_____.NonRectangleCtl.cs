@@ -28,13 +28,13 @@ namespace 非矩形控件
             points[0] = new Point(0, 0);
             points[1] = new Point((int)Math.Round(0.8 * Width), (int)Math.Round(0.2 * Height));
             // Corners are fractions of the current size, e.g. a 140 x 60 control gives (0,0),
-            // (112,12), (120,60), (35,50); AddLines leaves the path open and Region closes it back
-            // to the origin.
+            // (112,12), (120,60), (35,50); the figure is closed back to the origin after AddLines.
             points[2] = new Point((int)Math.Round(0.8571428571428571 * Width), Height);
             points[3] = new Point((int)Math.Round(0.25 * Width), (int)Math.Round(0.8333333333333334 * Height));
             Region returnVal;
             path = new GraphicsPath();
             path.AddLines(points);
+            path.CloseFigure();
             returnVal = new Region(path);
 
             return returnVal;

@@ -161,14 +161,10 @@ public class CsPartsTests
         var shape = new 非矩形控件.NonRectangleCtl();
         form.Controls.Add(shape);
         Assert.Equal(new RectangleF(0, 0, 120, 60), shape.Region.GetBounds(shape.CreateGraphics()));
-        // Mono clips the paint of a control with a Region to nothing, so its OnPaint draws on a bitmap here.
-        using (var canvas = new Bitmap(140, 60))
-        using (var g = Graphics.FromImage(canvas))
+        using (var shot = Ui.Screen(shape))
         {
-            g.Clear(Color.White);
-            Ui.Raise(shape, "OnPaint", new PaintEventArgs(g, new Rectangle(0, 0, 140, 60)));
-            Assert.Equal(Color.Blue.ToArgb(), canvas.GetPixel(60, 30).ToArgb());
-            Assert.Equal(Color.White.ToArgb(), canvas.GetPixel(130, 50).ToArgb());
+            Assert.True(Ui.Shows(shot, new Rectangle(55, 25, 10, 10), Color.Blue));
+            Assert.False(Ui.Shows(shot, new Rectangle(125, 45, 10, 10), Color.Blue));
         }
         shape.Size = new Size(280, 120);
         Assert.Equal(new RectangleF(0, 0, 240, 120), shape.Region.GetBounds(shape.CreateGraphics()));

@@ -96,13 +96,13 @@ Public Class ClockTestTests
     End Sub
 
     <Fact>
-    Public Sub Non_rectangular_control_takes_its_four_cornered_shape()
+    Public Sub Non_rectangular_control_shows_its_four_cornered_shape_in_blue()
         WithClockTest(Sub(form)
                           Dim shape = Find(Of 非矩形控件.NonRectangleCtl)(form, "NonRectangleCtl1")
-                          Using g = shape.CreateGraphics()
-                              Dim bounds = shape.Region.GetBounds(g)
-                              Assert.Equal(CSng(Math.Round(0.8571428571428571 * 467)), bounds.Width)
-                              Assert.InRange(bounds.Height, 170, 171)
+                          Using shot = Screen(shape)
+                              Assert.True(Shows(shot, New Rectangle(340, 50, 20, 20), Color.Blue))
+                              Assert.False(Shows(shot, New Rectangle(420, 0, 40, 20), Color.Blue))
+                              Assert.False(Shows(shot, New Rectangle(0, 140, 40, 30), Color.Blue))
                           End Using
                       End Sub)
     End Sub
