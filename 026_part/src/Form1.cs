@@ -803,27 +803,30 @@ namespace 常用控件
 
 		private void Button1_Click(object sender, System.EventArgs e)
 		{
-			// The count is taken once, before any item moves. Each pass moves the current
-			// SelectedItem. Removing it also removes it from the selection, so the next pass picks
-			// up the next selected item. Example: with three items selected, the loop runs three
-			// times and all three move.
-			int last = this.ListBox1.SelectedItems.Count - 1;
+			// The selected items are copied once, before any item moves, and each pass moves one
+			// of them. Example: with three items selected, the loop runs three times and all three
+			// move.
+			object[] selected = new object[this.ListBox1.SelectedItems.Count];
+			this.ListBox1.SelectedItems.CopyTo(selected, 0);
+			int last = selected.Length - 1;
 			for (int i = 0; i <= last; i++)
 			{
-				this.ListBox2.Items.Add(RuntimeHelpers.GetObjectValue(this.ListBox1.SelectedItem));
-				this.ListBox1.Items.Remove(RuntimeHelpers.GetObjectValue(this.ListBox1.SelectedItem));
+				this.ListBox2.Items.Add(RuntimeHelpers.GetObjectValue(selected[i]));
+				this.ListBox1.Items.Remove(RuntimeHelpers.GetObjectValue(selected[i]));
 			}
 		}
 
 		private void Button3_Click(object sender, System.EventArgs e)
 		{
-			// Works the same way as the "添加 >" handler, in the other direction: the selected count
-			// is fixed first, then the current SelectedItem moves on each pass.
-			int last = this.ListBox2.SelectedItems.Count - 1;
+			// Works the same way as the "添加 >" handler, in the other direction: the selected items
+			// are copied first, then each of them moves.
+			object[] selected = new object[this.ListBox2.SelectedItems.Count];
+			this.ListBox2.SelectedItems.CopyTo(selected, 0);
+			int last = selected.Length - 1;
 			for (int i = 0; i <= last; i++)
 			{
-				this.ListBox1.Items.Add(RuntimeHelpers.GetObjectValue(this.ListBox2.SelectedItem));
-				this.ListBox2.Items.Remove(RuntimeHelpers.GetObjectValue(this.ListBox2.SelectedItem));
+				this.ListBox1.Items.Add(RuntimeHelpers.GetObjectValue(selected[i]));
+				this.ListBox2.Items.Remove(RuntimeHelpers.GetObjectValue(selected[i]));
 			}
 		}
 

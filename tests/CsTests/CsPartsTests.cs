@@ -30,18 +30,16 @@ public class CsPartsTests
         form.Show();
         var members = Ui.Find<ListBox>(form, "ListBox1");
         var chosen = Ui.Find<ListBox>(form, "ListBox2");
-        // One name at a time: Mono's ListBox keeps a removed item's index selected, so a move of
-        // several names at once picks up the neighbours that slide into their places.
-        members.SetSelected(2, true);
+        foreach (var index in new[] { 1, 3, 5 })
+            members.SetSelected(index, true);
         Ui.Find<Button>(form, "Button1").PerformClick();
-        members.SetSelected(0, true);
-        Ui.Find<Button>(form, "Button1").PerformClick();
-        Assert.Equal(new[] { "Alice", "Tom" }, chosen.Items.Cast<string>());
-        Assert.Equal(new[] { "Jack", "Kait", "Ben", "Smith" }, members.Items.Cast<string>());
+        Assert.Equal(new[] { "Jack", "Kait", "Smith" }, chosen.Items.Cast<string>());
+        Assert.Equal(new[] { "Tom", "Alice", "Ben" }, members.Items.Cast<string>());
         chosen.SetSelected(0, true);
+        chosen.SetSelected(2, true);
         Ui.Find<Button>(form, "Button3").PerformClick();
-        Assert.Equal(new[] { "Tom" }, chosen.Items.Cast<string>());
-        Assert.Equal("Alice", members.Items[4]);
+        Assert.Equal(new[] { "Kait" }, chosen.Items.Cast<string>());
+        Assert.Equal(new[] { "Tom", "Alice", "Ben", "Jack", "Smith" }, members.Items.Cast<string>());
         Ui.Find<Button>(form, "Button2").PerformClick();
         Assert.Empty(members.Items);
         Assert.Equal(6, chosen.Items.Count);
