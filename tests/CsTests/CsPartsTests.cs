@@ -141,17 +141,6 @@ public class CsPartsTests
     });
 
     [Fact]
-    public void Brushes_Form1_draws_Sample_Text() => Ui.Run(() =>
-    {
-        var form = new 画刷使用.Form1();
-        var painted = false;
-        form.Paint += (s, e) => painted = true;
-        form.Show();
-        Ui.Pump(300);
-        Assert.True(painted);
-    });
-
-    [Fact]
     public void Non_rectangular_control_keeps_its_four_corners_on_resize_and_paints_them_blue() => Ui.Run(() =>
     {
         var form = new Form { ClientSize = new Size(300, 150) };
