@@ -20,6 +20,9 @@ namespace clickRect
 		/// </summary>
 		private System.ComponentModel.Container components = null;
 
+		// The triangle that Form1_Paint clips "Big Apple" to and Form1_MouseDown tests clicks against
+		private static readonly Point[] triangle={new Point(200,20),new Point(20,400),new Point(380,400)};
+
 		public Form1()
 		{
 			MouseDown += new MouseEventHandler(Form1_MouseDown);
@@ -76,7 +79,7 @@ namespace clickRect
 		private void Form1_MouseDown(object sender, MouseEventArgs e)
 		{
 			System.Drawing.Drawing2D.GraphicsPath path=new System.Drawing.Drawing2D.GraphicsPath();
-			path.AddPolygon(new Point[]{new Point(200,20),new Point(20,400),new Point(380,400)});
+			path.AddPolygon(triangle);
 			if(path.IsVisible(e.X,e.Y))
 				MessageBox.Show("Big Apple ("+e.X+", "+e.Y+")");
 		}
@@ -86,8 +89,7 @@ namespace clickRect
 			//create a new Graphics Path.
 			System.Drawing.Drawing2D.GraphicsPath path=new System.Drawing.Drawing2D.GraphicsPath();
 			//define the triangle shape
-			Point[] point={new Point(200,20),new Point(20,400),new Point(380,400)};
-			path.AddPolygon(point);
+			path.AddPolygon(triangle);
 			//convert the path into a region suitable for clipping area.
 			Region region=new Region(path);
 
