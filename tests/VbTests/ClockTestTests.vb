@@ -19,7 +19,7 @@ Public Class ClockTestTests
                     test(form)
                 Finally
                     For Each clock In {"MyClock1", "MyClock2"}.Select(Function(n) Find(Of 时钟.MyClock)(form, n))
-                        CType(GetType(时钟.MyClock).GetField("_tm", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(clock), System.Windows.Forms.Timer).Stop()
+                        StopClock(clock)
                     Next
                 End Try
             End Sub)

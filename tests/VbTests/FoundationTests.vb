@@ -197,10 +197,10 @@ Public Class FoundationTests
                                                             End Sub).ToArray())
         Dim fields = {"TextBox1", "TextBox2", "TextBox3", "TextBox4"}.Select(Function(n) Find(Of TextBox)(form, n)).ToArray()
         fields(0).Text = "张三" : fields(1).Text = "男" : fields(2).Text = "30" : fields(3).Text = "教师"
-        Dim submit = Find(Of 个人信息.PersonInfo)(form, "PersonInfo1").Controls.Find("Button1", True).Single()
-        CType(submit, Button).PerformClick()
+        Dim submit = Find(Of Button)(Find(Of 个人信息.PersonInfo)(form, "PersonInfo1"), "Button1")
+        submit.PerformClick()
         Assert.All(fields, Sub(f) Assert.Equal("", f.Text))
-        CType(submit, Button).PerformClick()
+        submit.PerformClick()
         Assert.Equal({"姓名：张三,性别：男,年龄：30,职业：教师", "姓名：,性别：,年龄：,职业："},
                      Find(Of ListBox)(form, "ListBox1").Items.Cast(Of String).ToArray())
         form.Close()

@@ -119,6 +119,11 @@ Friend Module Ui
         End Sub
     End Class
 
+    ''' <summary>Stops a clock's timer, which outlives the control.</summary>
+    Sub StopClock(ByVal clock As 时钟.MyClock)
+        CType(GetType(时钟.MyClock).GetField("_tm", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(clock), System.Windows.Forms.Timer).Stop()
+    End Sub
+
     Function Find(Of T As Control)(ByVal parent As Control, ByVal name As String) As T
         Return CType(parent.Controls.Find(name, True).Single(), T)
     End Function

@@ -60,7 +60,7 @@ Public Class VbPartsTests
                     Pump(1100)
                     Assert.NotEqual(before, clock.sec)
                 Finally
-                    CType(clock.GetType().GetField("_tm", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(clock), System.Windows.Forms.Timer).Stop()
+                    StopClock(clock)
                 End Try
             End Sub)
     End Sub
@@ -143,9 +143,10 @@ Public Class VbPartsTests
                 Dim added = form.Controls.Cast(Of Control).Single(Function(c) c.Text = "form hello")
                 Dim titles = Modal(AddressOf CType(added, Button).PerformClick,
                                    Function(hello)
-                                       hello.Controls.Cast(Of Control).Single(Function(c) c.Text = "OK").Focus()
-                                       CType(hello.Controls.Cast(Of Control).Single(Function(c) c.Text = "OK"), Button).PerformClick()
-                                       CType(hello.Controls.Cast(Of Control).Single(Function(c) c.Text = "form1 show"), Button).PerformClick()
+                                       Dim ok = hello.Controls.OfType(Of Button)().Single(Function(b) b.Text = "OK")
+                                       ok.Focus()
+                                       ok.PerformClick()
+                                       hello.Controls.OfType(Of Button)().Single(Function(b) b.Text = "form1 show").PerformClick()
                                        Return DialogResult.Cancel
                                    End Function)
                 Assert.Equal({"Programing Visual Basic.Net"}, titles.ToArray())
