@@ -24,8 +24,11 @@ Partial Public Class Form1
         Do
             Threading.Thread.Sleep(100) '线程挂起100毫秒
             i += 1
-            Me.ProgressBar1.Value = i '显示当前 Value 属性
-            Me.LblSum1.Text = CStr(i) '将计数值转换为字符串并输出到LblSum1.Text
+            ' The controls belong to the UI thread, so the update runs there through Invoke.
+            Me.Invoke(Sub()
+                          Me.ProgressBar1.Value = i '显示当前 Value 属性
+                          Me.LblSum1.Text = CStr(i) '将计数值转换为字符串并输出到LblSum1.Text
+                      End Sub)
         Loop Until i >= 1000 '迭代
     End Sub
 
@@ -34,8 +37,11 @@ Partial Public Class Form1
         Do
             Threading.Thread.Sleep(100) '线程挂起100毫秒
             i += 1
-            Me.ProgressBar2.Value = i '显示当前 Value 属性
-            Me.LblSum2.Text = CStr(i) '将计数值转换为字符串并输出到LblSum2.Text
+            ' The controls belong to the UI thread, so the update runs there through Invoke.
+            Me.Invoke(Sub()
+                          Me.ProgressBar2.Value = i '显示当前 Value 属性
+                          Me.LblSum2.Text = CStr(i) '将计数值转换为字符串并输出到LblSum2.Text
+                      End Sub)
         Loop Until i >= 1000 '迭代
     End Sub
 
@@ -54,6 +60,8 @@ Partial Public Class Form1
 
 
     Private Sub BtnSusp1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSusp1.Click
+        ' Only a running thread can be paused or resumed.
+        If Not thr1.IsAlive Then Exit Sub
         ' The caption picks pause or resume, so it must stay in step with the thread.
         If CType(sender, Button).Text = "暂停" Then
             thr1.Suspend()
@@ -67,6 +75,8 @@ Partial Public Class Form1
 
 
     Private Sub BtnSusp2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSusp2.Click
+        ' Only a running thread can be paused or resumed.
+        If Not thr2.IsAlive Then Exit Sub
         If CType(sender, Button).Text = "暂停" Then
             thr2.Suspend()
             Me.BtnSusp2.Text = "恢复"
@@ -91,6 +101,7 @@ Partial Public Class Form1
             End If
         End If
         Me.LblState1.Text = "Abort"
+        Me.BtnSusp1.Text = "暂停"
     End Sub
 
     Private Sub BtnAbt2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAbt2.Click
@@ -104,8 +115,15 @@ Partial Public Class Form1
             End If
         End If
         Me.LblState2.Text = "Abort"
+        Me.BtnSusp2.Text = "暂停"
     End Sub
 
+
+    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles MyBase.FormClosing
+        ' A running or paused counter would outlive the form, so both are stopped as it closes.
+        BtnAbt1_Click(sender, e)
+        BtnAbt2_Click(sender, e)
+    End Sub
 
     Private Sub BtnEnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnEnd.Click
         Me.Close()

@@ -7,6 +7,10 @@ Public Class FoundationTests
                 form.Show()
                 Dim sum1 = Find(Of Label)(form, "LblSum1")
                 Dim pause1 = Find(Of Button)(form, "BtnSusp1")
+                pause1.PerformClick()
+                Assert.Equal("暂停", pause1.Text)
+                Dim offThread = False
+                AddHandler sum1.TextChanged, Sub() offThread = offThread Or sum1.InvokeRequired
                 Find(Of Button)(form, "BtnStart").PerformClick()
                 Dim counts As New HashSet(Of Integer)
                 For n = 1 To 20
@@ -16,6 +20,7 @@ Public Class FoundationTests
                 Assert.Contains(counts, Function(c) c Mod 2 = 0)
                 Assert.Contains(counts, Function(c) c Mod 2 = 1)
                 Assert.True(Find(Of ProgressBar)(form, "ProgressBar2").Value > 0)
+                Assert.False(offThread)
 
                 pause1.PerformClick()
                 Assert.Equal("恢复", pause1.Text)
@@ -27,15 +32,22 @@ Public Class FoundationTests
                 Pump(400)
                 Assert.NotEqual(held, sum1.Text)
 
+                pause1.PerformClick()
                 Find(Of Button)(form, "BtnAbt1").PerformClick()
-                Find(Of Button)(form, "BtnAbt2").PerformClick()
                 Assert.Equal("Abort", Find(Of Label)(form, "LblState1").Text)
+                Assert.Equal("暂停", pause1.Text)
+                pause1.PerformClick()
                 Pump(300)
                 Dim stopped = sum1.Text
                 Pump(400)
                 Assert.Equal(stopped, sum1.Text)
+
+                Find(Of Button)(form, "BtnSusp2").PerformClick()
                 Find(Of Button)(form, "BtnEnd").PerformClick()
                 Assert.True(form.IsDisposed)
+                Pump(300)
+                Dim counter2 = CType(GetType(多线程.Form1).GetField("thr2", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form), Threading.Thread)
+                Assert.False(counter2.IsAlive)
             End Sub)
     End Sub
 
