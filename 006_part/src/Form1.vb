@@ -15,11 +15,14 @@ Public Class Form1
 
     Private Sub Form1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         g = e.Graphics
-        ' GDI+ keeps a file-loaded Bitmap's file locked, so copying it and disposing the source
-        ' frees pic1.jpg for Save to overwrite.
-        Dim src As New Bitmap(IO.Path.Combine(Application.StartupPath, "pic1.jpg"))
-        bm = New Bitmap(src)
-        src.Dispose()
+        ' The picture is loaded at the first paint only, so text and flips drawn on bm survive
+        ' a repaint. GDI+ keeps a file-loaded Bitmap's file locked, so copying it and disposing
+        ' the source frees pic1.jpg for Save to overwrite.
+        If bm Is Nothing Then
+            Dim src As New Bitmap(IO.Path.Combine(Application.StartupPath, "pic1.jpg"))
+            bm = New Bitmap(src)
+            src.Dispose()
+        End If
         g.DrawImage(bm, New Point(0, 0))  '盖贝图片
     End Sub
 

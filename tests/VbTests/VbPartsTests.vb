@@ -81,6 +81,10 @@ Public Class VbPartsTests
                     Using shot = Screen(form)
                         Assert.True(Shows(shot, New Rectangle(30, 50, 290, 60), Color.Yellow))
                     End Using
+                    form.Refresh()
+                    Using shot = Screen(form)
+                        Assert.True(Shows(shot, New Rectangle(30, 50, 290, 60), Color.Yellow))
+                    End Using
                     ' 垂直翻转 calls Bitmap.RotateFlip, which libgdiplus ignores once a Graphics has drawn
                     ' on the bitmap, so the flip is not seen here.
                     Find(Of Button)(form, "Button3").PerformClick()
