@@ -39,7 +39,7 @@ Public Class Form1
         Do
             i = i + 0.001
             Application.DoEvents()
-        Loop While i > 0
+        Loop While i < 1
 
     End Sub
     Public Sub ShowTax()
@@ -134,6 +134,7 @@ Public Class Form1
         frm = New hello
         ' ShowDialog is modal and blocks until closed, unlike Show.
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click

@@ -1,9 +1,9 @@
 Imports System.Object
 Public Class hello
 	Private Sub btnok_click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnok.Click
-		' Every click adds another button at the same spot; reassigning the WithEvents field
-		' leaves only the newest one wired to btn2_Click.
-		btn2 = New Button
+		' The first click makes the button; later clicks find it made, so the one button stays
+		' wired to btn2_Click.
+		If btn2 Is Nothing Then btn2 = New Button
 		With btn2
 			.Location = New Point(20, 40)
 			.Text = "form1 show"

@@ -150,6 +150,7 @@ Public Class VbPartsTests
                                        Dim ok = hello.Controls.OfType(Of Button)().Single(Function(b) b.Text = "OK")
                                        ok.Focus()
                                        ok.PerformClick()
+                                       ok.PerformClick()
                                        hello.Controls.OfType(Of Button)().Single(Function(b) b.Text = "form1 show").PerformClick()
                                        Return DialogResult.Cancel
                                    End Function)
@@ -162,30 +163,13 @@ Public Class VbPartsTests
     End Sub
 
     <Fact>
-    Public Sub WinApp_Button1_warns_shows_both_tax_lines_and_opens_a_form()
+    Public Sub WinApp_Button1_warns_shows_both_tax_lines_opens_a_form_and_returns()
         Run(Sub()
                 Dim form As New WinApp01.Form1
                 form.Show()
-                Dim opened As Form = Nothing
-                Dim watcher As New System.Windows.Forms.Timer With {.Interval = 100}
-                AddHandler watcher.Tick, Sub()
-                                             opened = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType() Is GetType(Form))
-                                             ' Button1 then loops forever on DoEvents; leaving it is the only way out.
-                                             If opened IsNot Nothing Then Thread.CurrentThread.Abort()
-                                         End Sub
-                Dim said = Modal(Sub()
-                                     Try
-                                         watcher.Start()
-                                         Find(Of Button)(form, "Button1").PerformClick()
-                                     Catch ex As ThreadAbortException
-                                         Thread.ResetAbort()
-                                     Finally
-                                         watcher.Stop()
-                                     End Try
-                                 End Sub)
+                Dim said = Modal(AddressOf Find(Of Button)(form, "Button1").PerformClick)
                 Assert.Equal({"You must enter a name.", "Price is a String. Tax is $5.12", "Price is a Decimal. Tax is $5.12"}, said.ToArray())
-                Assert.NotNull(opened)
-                opened.Close()
+                Application.OpenForms.Cast(Of Form).Single(Function(f) f.GetType() Is GetType(Form)).Close()
                 form.Close()
             End Sub)
     End Sub
