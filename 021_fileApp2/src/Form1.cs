@@ -294,7 +294,15 @@ namespace fileApp2
 			{
 				if (Interaction.MsgBox("该目录不存在，是否创建？", MsgBoxStyle.OkCancel, null) == MsgBoxResult.Ok)
 				{
-					Directory.CreateDirectory(Getdirpath);
+					// An empty path cannot be created; the reason is shown instead.
+					try
+					{
+						Directory.CreateDirectory(Getdirpath);
+					}
+					catch (ArgumentException ex)
+					{
+						Interaction.MsgBox(ex.Message, MsgBoxStyle.OkOnly, null);
+					}
 				}
 				else
 				{
@@ -322,7 +330,15 @@ namespace fileApp2
 			{
 				if (Interaction.MsgBox("该目录不存在，是否创建？", MsgBoxStyle.OkCancel, null) == MsgBoxResult.Ok)
 				{
-					Directory.CreateDirectory(Getdirpath);
+					// An empty path cannot be created; the reason is shown instead.
+					try
+					{
+						Directory.CreateDirectory(Getdirpath);
+					}
+					catch (ArgumentException ex)
+					{
+						Interaction.MsgBox(ex.Message, MsgBoxStyle.OkOnly, null);
+					}
 				}
 				else
 				{
@@ -379,7 +395,16 @@ namespace fileApp2
 
 			if (Directory.Exists(Getdirpath) == true)
 			{
-				Directory.Delete(Getdirpath);
+				// Only an empty directory is deleted; for any other the reason is shown and it stays.
+				try
+				{
+					Directory.Delete(Getdirpath);
+				}
+				catch (IOException ex)
+				{
+					Interaction.MsgBox(ex.Message, MsgBoxStyle.OkOnly, null);
+					return;
+				}
 				Interaction.MsgBox("该目录已删除", MsgBoxStyle.OkOnly, null);
 				this.TextBox1.Text = "";
 				this.ListBox1.Items.Clear();

@@ -75,7 +75,7 @@ public class FoundationTests
     });
 
     [Fact]
-    public void File_manager_lists_counts_goes_to_root_and_deletes_an_empty_folder() => Ui.Run(() =>
+    public void File_manager_lists_counts_goes_to_root_and_deletes_only_an_empty_folder() => Ui.Run(() =>
     {
         var dir = Path.Combine(Path.GetTempPath(), "fileApp2-" + Guid.NewGuid().ToString("N"));
         Directory.CreateDirectory(Path.Combine(dir, "a"));
@@ -92,6 +92,10 @@ public class FoundationTests
         Assert.Equal(new[] { Path.Combine(dir, "f.txt") }, list.Items.Cast<string>());
         Assert.Equal(new[] { "该目录下总共有2个子目录，1个文件。" }, Ui.Modal(Ui.Find<Button>(form, "Button4").PerformClick));
 
+        var refused = Ui.Modal(Ui.Find<Button>(form, "Button5").PerformClick);
+        Assert.DoesNotContain("该目录已删除", refused);
+        Assert.Single(refused);
+        Assert.True(File.Exists(Path.Combine(dir, "f.txt")));
         path.Text = Path.Combine(dir, "a");
         Assert.Equal(new[] { "该目录已删除" }, Ui.Modal(Ui.Find<Button>(form, "Button5").PerformClick));
         Assert.False(Directory.Exists(Path.Combine(dir, "a")));
@@ -104,7 +108,7 @@ public class FoundationTests
     });
 
     [Fact]
-    public void File_manager_creates_a_missing_folder_only_when_asked_to() => Ui.Run(() =>
+    public void File_manager_creates_a_missing_folder_only_when_asked_to_and_refuses_an_empty_path() => Ui.Run(() =>
     {
         var dir = Path.Combine(Path.GetTempPath(), "fileApp2-" + Guid.NewGuid().ToString("N"));
         var form = new fileApp2.Form1();
@@ -114,6 +118,8 @@ public class FoundationTests
         Assert.False(Directory.Exists(dir));
         Ui.Modal(Ui.Find<Button>(form, "Button2").PerformClick, DialogResult.OK);
         Assert.True(Directory.Exists(dir));
+        Ui.Find<TextBox>(form, "TextBox1").Text = "";
+        Assert.Equal(2, Ui.Modal(Ui.Find<Button>(form, "Button1").PerformClick, DialogResult.OK).Count);
         form.Close();
         Directory.Delete(dir);
     });
