@@ -771,7 +771,7 @@ namespace 常用控件
 			// Form1
 			// 
 			this.AutoScaleBaseSize = new System.Drawing.Size(6, 14);
-			this.ClientSize = new System.Drawing.Size(360, 149);
+			this.ClientSize = new System.Drawing.Size(800, 408);
 			this.Controls.AddRange(new System.Windows.Forms.Control[] {
 																  this._Button7,
 																  this._Label3,

@@ -68,13 +68,16 @@ public class CsPartsTests
     });
 
     [Fact]
-    public void Common_controls_show_menus_toolbar_status_bar_and_a_file_dialog() => Ui.Run(() =>
+    public void Common_controls_show_menus_toolbar_status_bar_and_a_file_dialog_with_every_control_in_view() => Ui.Run(() =>
     {
         var form = new 常用控件.Form1();
         form.Show();
         Assert.Equal(new[] { "文件", "编辑", "帮助" }, form.Menu.MenuItems.Cast<MenuItem>().Select(m => m.Text));
         Assert.Equal(new[] { "Open", "Save", "Print" }, form.Controls.OfType<ToolBar>().Single().Buttons.Cast<ToolBarButton>().Select(b => b.Text));
-        var panels = form.Controls.OfType<StatusBar>().Single().Panels;
+        var status = form.Controls.OfType<StatusBar>().Single();
+        Assert.All(form.Controls.Cast<Control>().Where(c => !(c is ToolBar || c is StatusBar)),
+            c => Assert.True(c.Right <= form.ClientSize.Width && c.Bottom <= status.Top, c.Name));
+        var panels = status.Panels;
         Assert.Equal("Ready...", panels[0].Text);
         Assert.Equal(DateTime.Today.ToLongDateString(), panels[1].Text);
         OpenFileDialog dialog = null;
