@@ -100,6 +100,10 @@ Partial Public Class MyClock
         mypen2.StartCap = System.Drawing.Drawing2D.LineCap.Round
         mypen2.Width = 4
         g.DrawLine(mypen2, x0, y0, x, y)
+        mypen.Dispose()
+        mypen1.Dispose()
+        mypen2.Dispose()
+        g.Dispose()
     End Sub
 
 End Class

@@ -55,6 +55,8 @@ Public Class laba
 
 
     Private Sub laba_SetBmp()
+        ' The picture shown until now is freed before the next one replaces it.
+        If Me.BackgroundImage IsNot Nothing Then Me.BackgroundImage.Dispose()
         If i = False Then
             Me.BackgroundImage = New Bitmap(IO.Path.Combine(Application.StartupPath, "喇叭2.jpg"))
         Else : Me.BackgroundImage = New Bitmap(IO.Path.Combine(Application.StartupPath, "喇叭1.jpg"))

@@ -134,6 +134,9 @@ namespace 画刷使用
 			// DirectionVertical lays the text out top to bottom, starting from (150, 50).
 			drawFormat.FormatFlags = StringFormatFlags.DirectionVertical;
 			e.Graphics.DrawString(drawText, drawFont, drawBrush, x, y, drawFormat);
+			drawFont.Dispose();
+			drawBrush.Dispose();
+			drawFormat.Dispose();
 		}
 	}
 }

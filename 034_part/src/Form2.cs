@@ -65,6 +65,9 @@ namespace 画刷使用
 			// The clip is set before DrawImage, so only pixels inside the polygon reach the form.
 			e.Graphics.Clip = region;
 			e.Graphics.DrawImage(bitmap, new Point(0, 0));
+			region.Dispose();
+			path.Dispose();
+			bitmap.Dispose();
 		}
 	}
 }
