@@ -179,6 +179,8 @@ namespace 压力表
 			p.StartCap=System.Drawing.Drawing2D.LineCap.SquareAnchor;
 			//Draw a line
 			g.DrawLine(p,Xcenter,Ycenter,x,y);
+			p.Dispose();
+			g.Dispose();
 		}
 
 
@@ -218,16 +220,16 @@ namespace 压力表
 		{
 			Pen p = new Pen(Color.Black);
 			p.StartCap=System.Drawing.Drawing2D.LineCap.SquareAnchor;
-			// Draws the pointer from the center of the dial at the zero position
+			// Draws the pointer from the center of the dial at the current pressure
 			float Xcenter=pictureBox1.Width/2;
 			float Ycenter=pictureBox1.Height/2;
 			float x,y;
 			float R=Xcenter;
-			// The zero position is cos(-π) = -1, which puts the point at the left edge on the
-			// center line.
-			x=(float)(Xcenter+R*Math.Cos(-Math.PI));
-			y=(float)(Ycenter+R*Math.Sin(-Math.PI));
+			// The same angle as draw(), so a repaint keeps the needle where press put it.
+			x=(float)(Xcenter+R*Math.Cos(-Math.PI/(Max-p_Min)*(press-p_Min)-Math.PI));
+			y=(float)(Ycenter+R*Math.Sin(-Math.PI/(Max-p_Min)*(press-p_Min)-Math.PI));
 			e.Graphics.DrawLine(p,Xcenter,Ycenter,x,y);
+			p.Dispose();
 
 		}
 	}

@@ -94,7 +94,7 @@ public class CsPartsTests
     });
 
     [Fact]
-    public void Gauge_needle_follows_press_within_its_scale_and_alerts_near_the_top() => Ui.Run(() =>
+    public void Gauge_needle_follows_press_within_its_scale_keeps_it_on_repaint_and_alerts_near_the_top() => Ui.Run(() =>
     {
         var form = new Form { ClientSize = new Size(120, 120) };
         form.Show();
@@ -109,6 +109,9 @@ public class CsPartsTests
         var dial = gauge.Controls.OfType<PictureBox>().Single();
 
         gauge.press = 50;
+        using (var shot = Ui.Screen(dial))
+            Assert.True(Ui.Shows(shot, new Rectangle(48, 85, 5, 5), Color.Black));
+        dial.Refresh();
         using (var shot = Ui.Screen(dial))
             Assert.True(Ui.Shows(shot, new Rectangle(48, 85, 5, 5), Color.Black));
         gauge.press = 150;
