@@ -443,10 +443,22 @@ namespace 筛法求素数
 
 		private void Button1_Click(object sender, global::System.EventArgs e)
 		{
-			int first = global::Microsoft.VisualBasic.CompilerServices.Conversions.ToInteger(this.TextBox1.Text);
-			int last = global::Microsoft.VisualBasic.CompilerServices.Conversions.ToInteger(this.TextBox2.Text);
+			int first;
+			int last;
+			// Empty or non-numeric bounds are reported instead of ending the program.
+			try
+			{
+				first = global::Microsoft.VisualBasic.CompilerServices.Conversions.ToInteger(this.TextBox1.Text);
+				last = global::Microsoft.VisualBasic.CompilerServices.Conversions.ToInteger(this.TextBox2.Text);
+			}
+			catch (global::System.InvalidCastException ex)
+			{
+				global::Microsoft.VisualBasic.Interaction.MsgBox(ex.Message, global::Microsoft.VisualBasic.MsgBoxStyle.OkOnly, null);
+				return;
+			}
 			global::Microsoft.VisualBasic.Collection numbers = new global::Microsoft.VisualBasic.Collection();
-			for (int number = first; number <= last; number++)
+			// Primes start at 2, so 1, 0 and negatives never enter the list.
+			for (int number = global::System.Math.Max(first, 2); number <= last; number++)
 			{
 				numbers.Add(number, "d" + number);
 			}

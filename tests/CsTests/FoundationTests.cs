@@ -27,11 +27,12 @@ public class FoundationTests
     });
 
     [Fact]
-    public void Sieve_lists_the_primes_between_two_numbers() => Ui.Run(() =>
+    public void Sieve_lists_the_primes_between_two_numbers_and_reports_empty_bounds() => Ui.Run(() =>
     {
         var form = new 筛法求素数.Form1();
         form.Show();
-        Ui.Find<TextBox>(form, "TextBox1").Text = "2";
+        Assert.Single(Ui.Modal(Ui.Find<Button>(form, "Button1").PerformClick));
+        Ui.Find<TextBox>(form, "TextBox1").Text = "1";
         Ui.Find<TextBox>(form, "TextBox2").Text = "20";
         Ui.Find<Button>(form, "Button1").PerformClick();
         Assert.Equal("2  3  5  7  11  13  17  19", Ui.Find<Label>(form, "Label3").Text.Trim());
