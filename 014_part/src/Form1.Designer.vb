@@ -117,7 +117,7 @@ Partial Class Form1
         'Form1
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(6, 14)
-        Me.ClientSize = New System.Drawing.Size(376, 221)
+        Me.ClientSize = New System.Drawing.Size(488, 280)
         Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.BtnOpen, Me.TxtNote, Me.Button2, Me.TextBox1, Me.Button1, Me.BtnSav, Me.BtnClr, Me.BtnFnt, Me.BtnExt})
         Me.Name = "Form1"
         Me.Text = "Form1"

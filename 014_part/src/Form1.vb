@@ -52,6 +52,8 @@ Public Class Form1
                 sr.Close() '关闭文件流读取器
             Catch ex As System.IO.FileNotFoundException
                 MsgBox(theDialog.FileName & " not found")
+            Catch ex As Exception When TypeOf ex Is System.IO.IOException OrElse TypeOf ex Is UnauthorizedAccessException
+                MsgBox(ex.Message)
             End Try
         End If
     End Sub

@@ -26,10 +26,11 @@ Public Class CommonDialogTests
     End Function
 
     <Fact>
-    Public Sub Edit_picture_runs_the_editor_stand_in_for_chosen_pictures_only()
+    Public Sub Edit_picture_is_in_view_and_runs_the_editor_stand_in_for_chosen_pictures_only()
         Run(Sub()
                 Dim form As New 通用对话框.Form1
                 form.Show()
+                Assert.All(form.Controls.Cast(Of Control)(), Sub(c) Assert.True(form.ClientRectangle.Contains(c.Bounds), c.Name))
                 Dim edit = Find(Of Button)(form, "Button1")
                 Dim folder = Environment.CurrentDirectory
                 Try
