@@ -161,6 +161,8 @@ namespace 透明窗体
 		private bool flag;
 		private void TrackBar1_Scroll(object sender, EventArgs e)
 		{
+			// The slider ends a fade still running, so no later tick undoes the chosen opacity.
+			Timer1.Enabled = false;
 			// For example, Value 50 sets Opacity 0.5 and shows "50%". temp is not changed here, so
 			// a later timer run starts from its last value.
 			Opacity = Convert.ToDouble(TrackBar1.Value) / 100;

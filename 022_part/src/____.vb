@@ -46,14 +46,14 @@ Public Class DataGlug
                     Me.Label5.BackColor = Color.Black
                     Me.Label6.BackColor = Color.Black
                     Me.Label7.BackColor = SystemColors.Control
-                ' Only Label1 and Label6, the left column, are darkened for this digit.
+                ' Only Label3 and Label4, the right column, are darkened for this digit.
                 Case 数码管.jishu.js1
-                    Me.Label1.BackColor = Color.Black
+                    Me.Label1.BackColor = SystemColors.Control
                     Me.Label2.BackColor = SystemColors.Control
-                    Me.Label3.BackColor = SystemColors.Control
-                    Me.Label4.BackColor = SystemColors.Control
+                    Me.Label3.BackColor = Color.Black
+                    Me.Label4.BackColor = Color.Black
                     Me.Label5.BackColor = SystemColors.Control
-                    Me.Label6.BackColor = Color.Black
+                    Me.Label6.BackColor = SystemColors.Control
                     Me.Label7.BackColor = SystemColors.Control
                 Case 数码管.jishu.js2
                     Me.Label1.BackColor = SystemColors.Control

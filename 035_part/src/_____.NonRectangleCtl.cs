@@ -46,6 +46,7 @@ namespace 非矩形控件
             // A new region is built on every resize so the outline keeps the same proportions; the
             // previous Region is replaced, not disposed here.
             Region = ctl.CreateRegion();
+            base.OnResize(e);
         }
 
         protected override void OnPaint(PaintEventArgs e)

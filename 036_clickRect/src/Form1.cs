@@ -101,6 +101,9 @@ namespace clickRect
 			for(int a=0;a<=120;a=a+30)
 				g.DrawString("Big Apple",font,Brushes.Blue,50,a);
 			//In effect only "Big Apple" will be drawed.
+			font.Dispose();
+			region.Dispose();
+			path.Dispose();
 		}
 	}
 }

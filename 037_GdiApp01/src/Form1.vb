@@ -29,6 +29,7 @@ Public Class Form1
         With Me.Button1.CreateGraphics
             ' Inset 10 pixels per side, so a 75x23 button gives a 55x3 rectangle.
             .DrawRectangle(Pens.Black, New Rectangle(10, 10, Me.Button1.Width - 20, Me.Button1.Height - 20))
+            .Dispose()
         End With
 
         Dim hpen As Pen = SystemPens.HighlightText
@@ -43,6 +44,7 @@ Public Class Form1
             ' This rectangle spans 70..240 by 70..110, covering the blue line that Paint draws at
             ' y = 70.
             .FillRectangle(hbrush1, New Rectangle(70, 70, 170, 40))
+            .Dispose()
         End With
     End Sub
 
@@ -59,5 +61,7 @@ Public Class Form1
         ' before recolouring.
         Dim testBrush As SolidBrush = CType(Brushes.Brown.Clone(), SolidBrush)
         testBrush.Color = Color.FromArgb(88, 120, 33, 27)
+        markBrush.Dispose()
+        testBrush.Dispose()
     End Sub
 End Class
