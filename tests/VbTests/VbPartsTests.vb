@@ -85,8 +85,8 @@ Public Class VbPartsTests
                     Using shot = Screen(form)
                         Assert.True(Shows(shot, New Rectangle(30, 50, 290, 60), Color.Yellow))
                     End Using
-                    ' 垂直翻转 calls Bitmap.RotateFlip, which libgdiplus ignores once a Graphics has drawn
-                    ' on the bitmap, so the flip is not seen here.
+                    ' 垂直翻转 calls Bitmap.RotateFlip, which libgdiplus ignores once a Graphics has been
+                    ' made for the bitmap, so the flip is not seen here.
                     Find(Of Button)(form, "Button3").PerformClick()
                     form.Close()
                     Assert.NotEqual(original, IO.File.ReadAllBytes(file))
