@@ -9,8 +9,7 @@ namespace 非矩形控件
     {
         public NonRectangleCtl()
         {
-            NonRectangleCtl ctl = this;
-            ctl.InitializeComponent();
+            InitializeComponent();
         }
 
         protected override void Dispose(bool disposing)
@@ -31,21 +30,17 @@ namespace 非矩形控件
             // (112,12), (120,60), (35,50); the figure is closed back to the origin after AddLines.
             points[2] = new Point((int)Math.Round(0.8571428571428571 * Width), Height);
             points[3] = new Point((int)Math.Round(0.25 * Width), (int)Math.Round(0.8333333333333334 * Height));
-            Region returnVal;
             path = new GraphicsPath();
             path.AddLines(points);
             path.CloseFigure();
-            returnVal = new Region(path);
-
-            return returnVal;
+            return new Region(path);
         }
 
         protected override void OnResize(EventArgs e)
         {
-            NonRectangleCtl ctl = this;
             // A new region is built on every resize so the outline keeps the same proportions; the
             // previous Region is replaced, not disposed here.
-            Region = ctl.CreateRegion();
+            Region = CreateRegion();
             base.OnResize(e);
         }
 
