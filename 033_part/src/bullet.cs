@@ -59,12 +59,12 @@ namespace 标示牌
                 case alignment.up:
                     {
                         string text = "Please stand up!";
-                        System.Drawing.Pen rabbit = new System.Drawing.Pen(System.Drawing.Color.Blue);
+                        System.Drawing.Pen pen = new System.Drawing.Pen(System.Drawing.Color.Blue);
                         // A 5-pixel pen is centred on the edge, so the border spreads about 2.5
                         // pixels to each side of the 200 by 50 box at (10, 10).
-                        rabbit.Width = 5;
+                        pen.Width = 5;
                         e.Graphics.FillRectangle(System.Drawing.Brushes.LightGreen, new Rectangle(10, 10, 200, 50));
-                        e.Graphics.DrawRectangle(rabbit, new Rectangle(10, 10, 200, 50));
+                        e.Graphics.DrawRectangle(pen, new Rectangle(10, 10, 200, 50));
                         // Text starts at (30, 30), 20 pixels inside the box on both axes; longer
                         // wording at this size may run past the right edge.
                         e.Graphics.DrawString(text, new System.Drawing.Font("Arial", 14, FontStyle.Bold), System.Drawing.Brushes.Blue, 30, 30);
@@ -73,20 +73,20 @@ namespace 标示牌
                 case alignment.mid:
                     {
                         string text = "No Smoking!";
-                        System.Drawing.Pen rabbit = new System.Drawing.Pen(System.Drawing.Color.Black);
-                        rabbit.Width = 5;
+                        System.Drawing.Pen pen = new System.Drawing.Pen(System.Drawing.Color.Black);
+                        pen.Width = 5;
                         e.Graphics.FillRectangle(System.Drawing.Brushes.Gray, new Rectangle(10, 10, 200, 50));
-                        e.Graphics.DrawRectangle(rabbit, new Rectangle(10, 10, 200, 50));
+                        e.Graphics.DrawRectangle(pen, new Rectangle(10, 10, 200, 50));
                         e.Graphics.DrawString(text, new System.Drawing.Font("Arial", 14, FontStyle.Bold), System.Drawing.Brushes.Black, 30, 30);
                         break;
                     }
                 case alignment.down:
                     {
                         string text = "Please sit down!";
-                        System.Drawing.Pen rabbit = new System.Drawing.Pen(System.Drawing.Color.Red);
-                        rabbit.Width = 5;
+                        System.Drawing.Pen pen = new System.Drawing.Pen(System.Drawing.Color.Red);
+                        pen.Width = 5;
                         e.Graphics.FillRectangle(System.Drawing.Brushes.Yellow, new Rectangle(10, 10, 200, 50));
-                        e.Graphics.DrawRectangle(rabbit, new Rectangle(10, 10, 200, 50));
+                        e.Graphics.DrawRectangle(pen, new Rectangle(10, 10, 200, 50));
                         e.Graphics.DrawString(text, new System.Drawing.Font("Arial", 14, FontStyle.Bold), System.Drawing.Brushes.Red, 30, 30);
                         break;
                     }
