@@ -119,18 +119,14 @@ namespace Project1
 			// Arguments are red, green and blue, so 20, 0, 200 gives a deep blue.
 			BackColor = Color.FromArgb(20, 0, 200);
 
-			var argobj_ = lb1;
-			argobj_.Text = "hello ,World";
-			argobj_.Location = new Point(30, 30);
-			argobj_.Font = new Font("黑体", 12F, FontStyle.Bold | FontStyle.Italic);
-			argobj_.Size = new Size(150, 30);
-			{
-				var withBlock = txtbox;
-				withBlock.Text = "";
-				withBlock.Location = new Point(100, 90);
-				// The point converts to a width of 70 and a height of 20.
-				withBlock.Size = new Size(new Point(70, 20));
-			}
+			lb1.Text = "hello ,World";
+			lb1.Location = new Point(30, 30);
+			lb1.Font = new Font("黑体", 12F, FontStyle.Bold | FontStyle.Italic);
+			lb1.Size = new Size(150, 30);
+			txtbox.Text = "";
+			txtbox.Location = new Point(100, 90);
+			// The point converts to a width of 70 and a height of 20.
+			txtbox.Size = new Size(new Point(70, 20));
 
 			Controls.Add(lb1);
 			Controls.Add(txtbox);
