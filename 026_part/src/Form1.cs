@@ -1006,7 +1006,6 @@ namespace 常用控件
 
 			StatusBarPanel statusBarPanel1 = new StatusBarPanel();
 			StatusBarPanel statusBarPanel2 = new StatusBarPanel();
-			StatusBarPanel spanel;
 
 			// Set first panel properties
 			statusBarPanel1.BorderStyle = StatusBarPanelBorderStyle.Sunken;
@@ -1014,13 +1013,12 @@ namespace 常用控件
 			// Spring lets the first panel take up the width left over once the second panel has
 			// been sized to its contents.
 			statusBarPanel1.AutoSize = StatusBarPanelAutoSize.Spring;
-			spanel = statusBarPanel2;
-			spanel.BorderStyle = StatusBarPanelBorderStyle.Raised;
+			statusBarPanel2.BorderStyle = StatusBarPanelBorderStyle.Raised;
 			// The time and date are read once, when the status bar is built, and are never
 			// refreshed while the form is open.
-			spanel.ToolTipText = DateTime.Now.ToShortTimeString();
-			spanel.Text = DateTime.Today.ToLongDateString();
-			spanel.AutoSize = StatusBarPanelAutoSize.Contents;
+			statusBarPanel2.ToolTipText = DateTime.Now.ToShortTimeString();
+			statusBarPanel2.Text = DateTime.Today.ToLongDateString();
+			statusBarPanel2.AutoSize = StatusBarPanelAutoSize.Contents;
 			// Display the StatusBarPanels
 			objStatusBar.ShowPanels = true;
 
