@@ -81,7 +81,7 @@ namespace 合并排序
 		[STAThread]
 		public static void Main()
 		{
-			Application.Run((Form) new Form1());
+			Application.Run(new Form1());
 		}
 
 		internal virtual Button Button1
@@ -169,19 +169,15 @@ namespace 合并排序
 			B = new int[8] { 2, 4, 6, 8, 10, 12, 14, 16 };
 			Label1.Text = "数组A：";
 			Label2.Text = "数组B：";
-			int[] array = A;
-			foreach (int num in array)
+			foreach (int value in A)
 			{
-				I = num;
-				Label label = Label1;
-				label.Text = label.Text + Conversions.ToString(I) + Strings.Space(2);
+				I = value;
+				Label1.Text = Label1.Text + Conversions.ToString(I) + Strings.Space(2);
 			}
-			array = B;
-			foreach (int num2 in array)
+			foreach (int value in B)
 			{
-				I = num2;
-				Label label = Label2;
-				label.Text = label.Text + Conversions.ToString(I) + Strings.Space(2);
+				I = value;
+				Label2.Text = Label2.Text + Conversions.ToString(I) + Strings.Space(2);
 			}
 		}
 
@@ -190,41 +186,39 @@ namespace 合并排序
 			// Sized as UBound(A)+1 + UBound(B)+1, i.e. 6 + 8 = 14 slots, so every element of both
 			// inputs lands exactly once.
 			C = new int[checked(A.Length + B.Length - 1) + 1];
-			int num = 0;
-			int num2 = 0;
-			int num3 = 0;
+			int indexA = 0;
+			int indexB = 0;
+			int indexC = 0;
 			// Two-pointer merge; the result is sorted only if A and B each arrive in ascending
 			// order, as Form1_Load sets them.
-			while (num <= Information.UBound(A) && num2 <= Information.UBound(B))
+			while (indexA <= Information.UBound(A) && indexB <= Information.UBound(B))
 			{
 				// On equal values the element from B goes first, since only a strictly smaller A
 				// element is taken.
-				if (A[num] < B[num2])
+				if (A[indexA] < B[indexB])
 				{
-					C[num3] = A[num];
-					num = checked(num + 1);
+					C[indexC] = A[indexA];
+					indexA = checked(indexA + 1);
 				}
 				else
 				{
-					C[num3] = B[num2];
-					num2 = checked(num2 + 1);
+					C[indexC] = B[indexB];
+					indexB = checked(indexB + 1);
 				}
-				num3 = checked(num3 + 1);
+				indexC = checked(indexC + 1);
 			}
 			// Once one input is used up, at most one of these tail loops does any work; the
 			// other's index already exceeds its UBound.
-			for (; num <= Information.UBound(A); num = checked(num + 1), num3 = checked(num3 + 1))
-				C[num3] = A[num];
-			for (; num2 <= Information.UBound(B); num2 = checked(num2 + 1), num3 = checked(num3 + 1))
-				C[num3] = B[num2];
+			for (; indexA <= Information.UBound(A); indexA = checked(indexA + 1), indexC = checked(indexC + 1))
+				C[indexC] = A[indexA];
+			for (; indexB <= Information.UBound(B); indexB = checked(indexB + 1), indexC = checked(indexC + 1))
+				C[indexC] = B[indexB];
 			// Text is reset here, so repeated clicks redraw C rather than appending to it.
 			Label3.Text = "合并后数组C：\r\n";
-			int[] array = C;
-			foreach (int num4 in array)
+			foreach (int value in C)
 			{
-				I = num4;
-				Label label = Label3;
-				label.Text = label.Text + Conversions.ToString(I) + Strings.Space(2);
+				I = value;
+				Label3.Text = Label3.Text + Conversions.ToString(I) + Strings.Space(2);
 			}
 		}
 	}
