@@ -7,11 +7,7 @@ namespace 数组练习
 {
     public partial class Form1 : global::System.Windows.Forms.Form
     {
-        [global::System.Runtime.CompilerServices.SpecialName]
-        private int[] numbers;
-
-        [global::System.Runtime.CompilerServices.SpecialName]
-        private StaticLocalInitFlag numbersInit;
+        private int[] numbers = new int[10];
 
         // Form 重写 Dispose，以清理组件列表。
         protected override void Dispose(bool disposing)
@@ -26,7 +22,6 @@ namespace 数组练习
 
         public Form1()
         {
-            numbersInit = new StaticLocalInitFlag();
             InitializeComponent();
         }
 
@@ -68,63 +63,43 @@ namespace 数组练习
 
         private void Button2_Click(System.Object sender, System.EventArgs e)
         {
-            if (numbersInit.State != 1)
-            {
-                global::System.Threading.Monitor.Enter(numbersInit);
-                try
-                {
-                    if (numbersInit.State == 0)
-                    {
-                        numbersInit.State = 2;
-                        numbers = new int[10];
-                    }
-                    else if (numbersInit.State == 2)
-                        throw new IncompleteInitialization();
-                }
-                finally
-                {
-                    numbersInit.State = 1;
-                    global::System.Threading.Monitor.Exit(numbersInit);
-                }
-            }
             Label2.Text = "";
-            int num;
+            int index;
             switch (((Button)sender).TabIndex)
             {
                 case 0:
                     TextBox2.Text = "";
-                    num = 0;
+                    index = 0;
                     do
                     {
                         VBMath.Randomize();
-                        numbers[num] = checked((int)System.Math.Round((double)(50f + 50f * VBMath.Rnd())));
-                        TextBox textBox = TextBox2;
-                        textBox.Text = textBox.Text + StringType.FromInteger(numbers[num]) + Strings.Space(2);
-                        num = checked(num + 1);
-                    } while (num <= 9);
+                        numbers[index] = checked((int)System.Math.Round(50f + 50f * VBMath.Rnd()));
+                        TextBox2.Text = TextBox2.Text + StringType.FromInteger(numbers[index]) + Strings.Space(2);
+                        index = checked(index + 1);
+                    } while (index <= 9);
                     return;
                 case 1:
                     {
-                        num = 0;
+                        index = 0;
                         do
                         {
-                            for (int i = checked(num + 1); i <= 9; i = checked(i + 1))
+                            for (int i = checked(index + 1); i <= 9; i = checked(i + 1))
                             {
-                                if (numbers[i] < numbers[num])
+                                if (numbers[i] < numbers[index])
                                 {
-                                    int temp = numbers[num];
-                                    numbers[num] = numbers[i];
+                                    int temp = numbers[index];
+                                    numbers[index] = numbers[i];
                                     numbers[i] = temp;
                                 }
                             }
-                            num = checked(num + 1);
-                        } while (num <= 8);
-                        num = 0;
+                            index = checked(index + 1);
+                        } while (index <= 8);
+                        index = 0;
                         do
                         {
-                            Label2.Text = Label2.Text + StringType.FromInteger(numbers[num]) + Strings.Space(2);
-                            num = checked(num + 1);
-                        } while (num <= 9);
+                            Label2.Text = Label2.Text + StringType.FromInteger(numbers[index]) + Strings.Space(2);
+                            index = checked(index + 1);
+                        } while (index <= 9);
                         return;
                     }
             }
