@@ -59,13 +59,11 @@ namespace 个人信息
 		public string outstr;
 		internal virtual GroupBox GroupBox1
 		{
-			[CompilerGenerated]
 			get
 			{
 				return _GroupBox1;
 			}
 			[MethodImpl(MethodImplOptions.Synchronized)]
-			[CompilerGenerated]
 			set
 			{
 				if (_GroupBox1 != null)
@@ -80,13 +78,11 @@ namespace 个人信息
 
 		internal virtual Label Label1
 		{
-			[CompilerGenerated]
 			get
 			{
 				return _Label1;
 			}
 			[MethodImpl(MethodImplOptions.Synchronized)]
-			[CompilerGenerated]
 			set
 			{
 				if (_Label1 != null)
@@ -101,13 +97,11 @@ namespace 个人信息
 
 		internal virtual TextBox TextBox1
 		{
-			[CompilerGenerated]
 			get
 			{
 				return _TextBox1;
 			}
 			[MethodImpl(MethodImplOptions.Synchronized)]
-			[CompilerGenerated]
 			set
 			{
 				if (_TextBox1 != null)
@@ -122,40 +116,35 @@ namespace 个人信息
 
 		internal virtual Button Button1
 		{
-			[CompilerGenerated]
 			get
 			{
 				return _Button1;
 			}
 			[MethodImpl(MethodImplOptions.Synchronized)]
-			[CompilerGenerated]
 			set
 			{
 				// The same Button1_Click handler is detached from the old button and attached to
 				// the new one, so replacing Button1 never leaves a button that submits twice or
 				// not at all.
-				EventHandler obj = Button1_Click;
 				if (_Button1 != null)
 				{
-					_Button1.Click -= obj;
+					_Button1.Click -= Button1_Click;
 				}
 				_Button1 = value;
 				if (_Button1 != null)
 				{
-					_Button1.Click += obj;
+					_Button1.Click += Button1_Click;
 				}
 			}
 		}
 
 		internal virtual Label Label2
 		{
-			[CompilerGenerated]
 			get
 			{
 				return _Label2;
 			}
 			[MethodImpl(MethodImplOptions.Synchronized)]
-			[CompilerGenerated]
 			set
 			{
 				if (_Label2 != null)
@@ -170,13 +159,11 @@ namespace 个人信息
 
 		internal virtual Label Label3
 		{
-			[CompilerGenerated]
 			get
 			{
 				return _Label3;
 			}
 			[MethodImpl(MethodImplOptions.Synchronized)]
-			[CompilerGenerated]
 			set
 			{
 				if (_Label3 != null)
@@ -191,13 +178,11 @@ namespace 个人信息
 
 		internal virtual TextBox TextBox2
 		{
-			[CompilerGenerated]
 			get
 			{
 				return _TextBox2;
 			}
 			[MethodImpl(MethodImplOptions.Synchronized)]
-			[CompilerGenerated]
 			set
 			{
 				if (_TextBox2 != null)
@@ -213,13 +198,11 @@ namespace 个人信息
 		
 		internal virtual TextBox TextBox3
 		{
-			[CompilerGenerated]
 			get
 			{
 				return _TextBox3;
 			}
 			[MethodImpl(MethodImplOptions.Synchronized)]
-			[CompilerGenerated]
 			set
 			{
 				if (_TextBox3 != null)
@@ -239,13 +222,11 @@ namespace 个人信息
 		/// </summary>
 		public virtual event submitEventHandler submit
 		{
-			[CompilerGenerated]
 			[MethodImpl(MethodImplOptions.Synchronized)]
 			add
 			{
 				submitEvent = (submitEventHandler)Delegate.Combine(submitEvent, value);
 			}
-			[CompilerGenerated]
 			[MethodImpl(MethodImplOptions.Synchronized)]
 			remove
 			{
@@ -255,13 +236,11 @@ namespace 个人信息
 
 		internal virtual Label Label4
 		{
-			[CompilerGenerated]
 			get
 			{
 				return _Label4;
 			}
 			[MethodImpl(MethodImplOptions.Synchronized)]
-			[CompilerGenerated]
 			set
 			{
 				if (_Label4 != null)
@@ -276,13 +255,11 @@ namespace 个人信息
 
 		internal virtual TextBox TextBox4
 		{
-			[CompilerGenerated]
 			get
 			{
 				return _TextBox4;
 			}
 			[MethodImpl(MethodImplOptions.Synchronized)]
-			[CompilerGenerated]
 			set
 			{
 				if (_TextBox4 != null)
