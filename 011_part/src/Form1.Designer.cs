@@ -71,15 +71,14 @@ namespace 筛法求素数
 			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
 			set
 			{
-				global::System.EventHandler value2 = new global::System.EventHandler(this.Button2_Click);
 				if (this._Button2 != null)
 				{
-					this._Button2.Click -= value2;
+					this._Button2.Click -= new global::System.EventHandler(this.Button2_Click);
 				}
 				this._Button2 = value;
 				if (this._Button2 != null)
 				{
-					this._Button2.Click += value2;
+					this._Button2.Click += new global::System.EventHandler(this.Button2_Click);
 				}
 			}
 		}
@@ -156,15 +155,14 @@ namespace 筛法求素数
 			[global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
 			set
 			{
-				global::System.EventHandler value2 = new global::System.EventHandler(this.Button1_Click);
 				if (this._Button1 != null)
 				{
-					this._Button1.Click -= value2;
+					this._Button1.Click -= new global::System.EventHandler(this.Button1_Click);
 				}
 				this._Button1 = value;
 				if (this._Button1 != null)
 				{
-					this._Button1.Click += value2;
+					this._Button1.Click += new global::System.EventHandler(this.Button1_Click);
 				}
 			}
 		}
