@@ -228,7 +228,7 @@ Module module1
     Function Average(ByVal ParamArray i() As Integer) As Single
         Dim av As Single
         Dim n As Integer
-        If CInt(i.Length) = 0 Then
+        If i.Length = 0 Then
             MsgBox("没有传递数组", , "警告")
         Else
             Dim sum As Integer
