@@ -6,7 +6,6 @@ using System.Drawing;
 using System.IO;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
-using fileApp2;
 
 namespace fileApp2
 {
@@ -284,10 +283,9 @@ namespace fileApp2
 				Interaction.MsgBox("该目录存在", MsgBoxStyle.OkOnly, null);
 				string[] Getpath = Directory.GetDirectories(Getdirpath);
 				this.ListBox1.Items.Clear();
-				foreach (string Getpath_Item in  Getpath)
+				foreach (string Getpath_Item in Getpath)
 				{
-					Getdirpath = Getpath_Item;
-					this.ListBox1.Items.Add(Getdirpath);
+					this.ListBox1.Items.Add(Getpath_Item);
 				}
 			}
 			else
@@ -320,9 +318,8 @@ namespace fileApp2
 				Interaction.MsgBox("该目录存在", MsgBoxStyle.OkOnly, null);
 				string[] Getpath = Directory.GetFiles(Getdirpath);
 				this.ListBox1.Items.Clear();
-				foreach (string Getpath1_Item in Getpath)
+				foreach (string Getpath1 in Getpath)
 				{
-					string Getpath1 = Getpath1_Item;
 					this.ListBox1.Items.Add(Getpath1);
 				}
 			}
