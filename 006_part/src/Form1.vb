@@ -34,8 +34,8 @@ Public Class Form1
         Select Case CType(sender, Button).Text
             Case "写字"
                 Dim font1 As New System.Drawing.Font("Arial black", 30, FontStyle.Bold)
-                Dim salgba As New SolidBrush(Color.Yellow)
-                g2.DrawString("Who am I???", font1, salgba, 30, 50)
+                Dim brush1 As New SolidBrush(Color.Yellow)
+                g2.DrawString("Who am I???", font1, brush1, 30, 50)
 
             Case "垂直翻转"
                 bm.RotateFlip(RotateFlipType.RotateNoneFlipY)
