@@ -1,7 +1,6 @@
 using System;
 
 namespace 交互对话框;
-#region Program
 public class Form1:System.Windows.Forms.Form
 {
 	#region Windows 窗体设计器生成的代码
@@ -235,4 +234,3 @@ public class Form1:System.Windows.Forms.Form
 		}
 	}
 }
-#endregion
