@@ -811,8 +811,8 @@ namespace 常用控件
 			int last = selected.Length - 1;
 			for (int i = 0; i <= last; i++)
 			{
-				this.ListBox2.Items.Add(RuntimeHelpers.GetObjectValue(selected[i]));
-				this.ListBox1.Items.Remove(RuntimeHelpers.GetObjectValue(selected[i]));
+				this.ListBox2.Items.Add(selected[i]);
+				this.ListBox1.Items.Remove(selected[i]);
 			}
 		}
 
@@ -825,8 +825,8 @@ namespace 常用控件
 			int last = selected.Length - 1;
 			for (int i = 0; i <= last; i++)
 			{
-				this.ListBox1.Items.Add(RuntimeHelpers.GetObjectValue(selected[i]));
-				this.ListBox2.Items.Remove(RuntimeHelpers.GetObjectValue(selected[i]));
+				this.ListBox1.Items.Add(selected[i]);
+				this.ListBox2.Items.Remove(selected[i]);
 			}
 		}
 
@@ -836,7 +836,7 @@ namespace 常用控件
 			// would change Items.Count while the loop is still indexing into it.
 			for (int Index = 0; Index <= (this.ListBox1.Items.Count - 1); Index++)
 			{
-				this.ListBox2.Items.Add(RuntimeHelpers.GetObjectValue(this.ListBox1.Items[Index]));
+				this.ListBox2.Items.Add(this.ListBox1.Items[Index]);
 			}
 			this.ListBox1.Items.Clear();
 		}
