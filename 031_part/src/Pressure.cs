@@ -157,6 +157,18 @@ namespace 压力表
 			}
 		}
 
+		// The needle's angle for the current press, which draw() and the dial's Paint share.
+		// The low end gives an angle of -π, so the needle points left. Full scale gives -2π,
+		// so it points right. At half scale (50 of 0 to 100) the angle is -1.5π and the sine
+		// is 1, so the needle points straight down, because screen y grows downward.
+		private double NeedleAngle
+		{
+			get
+			{
+				return -Math.PI/(Max-p_Min)*(press-p_Min)-Math.PI;
+			}
+		}
+
 		/// <summary>
 		/// Calculates the pointer direction and draws the pointer on the dial
 		/// </summary>
@@ -167,11 +179,8 @@ namespace 压力表
 			float x,y;
 			// The radius is half the width, so the needle reaches the left and right edges.
 			float R=Xcenter;
-			// The low end gives an angle of -π, so the needle points left. Full scale gives -2π,
-			// so it points right. At half scale (50 of 0 to 100) the angle is -1.5π and the sine
-			// is 1, so the needle points straight down, because screen y grows downward.
-			x=(float)(Xcenter+R*Math.Cos(-Math.PI/(Max-p_Min)*(press-p_Min)-Math.PI));
-			y=(float)(Ycenter+R*Math.Sin(-Math.PI/(Max-p_Min)*(press-p_Min)-Math.PI));
+			x=(float)(Xcenter+R*Math.Cos(NeedleAngle));
+			y=(float)(Ycenter+R*Math.Sin(NeedleAngle));
 			Graphics g=pictureBox1.CreateGraphics();
 			// The whole box is cleared, so only the needle is shown.
 			g.Clear(SystemColors.Control);
@@ -226,8 +235,8 @@ namespace 压力表
 			float x,y;
 			float R=Xcenter;
 			// The same angle as draw(), so a repaint keeps the needle where press put it.
-			x=(float)(Xcenter+R*Math.Cos(-Math.PI/(Max-p_Min)*(press-p_Min)-Math.PI));
-			y=(float)(Ycenter+R*Math.Sin(-Math.PI/(Max-p_Min)*(press-p_Min)-Math.PI));
+			x=(float)(Xcenter+R*Math.Cos(NeedleAngle));
+			y=(float)(Ycenter+R*Math.Sin(NeedleAngle));
 			e.Graphics.DrawLine(p,Xcenter,Ycenter,x,y);
 			p.Dispose();
 
